@@ -25,6 +25,16 @@ Public Class frmDiscountOrder
     ''' Typed amount, or 0 when Apply was not used or the text did not parse.
     ''' </summary>
     Public Shared amountEntered As Double
+    ''' <summary>
+    ''' The dollar amount chosen: the preset percent of orderTotal, else the typed amount; negative
+    ''' when the total is to be raised.
+    ''' </summary>
+    Public Shared ReadOnly Property theAmount As Double
+        Get
+            Dim amount As Double = If(btnDiscount > 0, orderTotal * btnDiscount / 100, amountEntered)
+            Return If(btnMinusPlus = 1, -amount, amount)
+        End Get
+    End Property
 
     Public Sub me_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' KeyPreview lets the form see Escape (code 27) even while a control has focus.

@@ -395,12 +395,12 @@ Partial Public Class frmMain
         If barcodeFlag = 1 Then
             enterKeyPressed()
         Else
-            frmDiscount.orderTotal = orderTotal
-            frmDiscount.ShowDialog()
+            frmDiscountOrder.orderTotal = orderTotal
+            frmDiscountOrder.ShowDialog()
             ' Only positive amounts are applied. Discounts are stored as negatives and add up: two
             ' $5.00 discounts give orderDiscountExtra = -10.
-            If frmDiscount.theAmount > 0 Then
-                orderDiscountExtra = orderDiscountExtra + (frmDiscount.theAmount * -1)
+            If frmDiscountOrder.theAmount > 0 Then
+                orderDiscountExtra = orderDiscountExtra + (frmDiscountOrder.theAmount * -1)
                 Call populateDatagridBG()
             End If
 

@@ -1,0 +1,4 @@
+Public Class CreatingTables
+    Inherits System.Windows.Forms.Form
+
+End Class

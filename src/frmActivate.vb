@@ -1,0 +1,4 @@
+Public Class frmActivate
+    Inherits System.Windows.Forms.Form
+    Public dontEnd As Integer
+End Class

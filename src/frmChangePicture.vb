@@ -1,0 +1,4 @@
+Public Class frmChangePicture
+    Inherits System.Windows.Forms.Form
+    Public initialPicture As String
+End Class

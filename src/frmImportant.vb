@@ -1,0 +1,4 @@
+Public Class frmImportant
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Public Class frmStatement
+    Inherits System.Windows.Forms.Form
+
+End Class

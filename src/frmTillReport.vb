@@ -1,0 +1,4 @@
+Public Class frmTillReport
+    Inherits System.Windows.Forms.Form
+
+End Class
