@@ -248,13 +248,13 @@ Public Class createDatabase
         Return errorCode
     End Function
     ''' <summary>
-    ''' There is no USE statement here, so every row goes into whatever database the connection
-    ''' string opens. Nothing checks for existing rows, so running this twice duplicates every seed
-    ''' row.
+    ''' The rows go into renroVia, where createTables made the tables. Nothing checks for existing
+    ''' rows, so running this twice duplicates every seed row.
     ''' </summary>
     Function insertDefaultValues(ByVal installDefault As Integer) As Integer
         Dim errorCode As Integer = 0
         Dim str As String = ""
+        str &= vbCrLf & "USE [renroVia]  "
         'options
         str &= vbCrLf & " INSERT INTO [dbo].[options] ([stockReminder],[outOfStockReminder],[printer],[t_pass]) VALUES (1,1,0,'renroVia')"
         ' Fills in the business details with placeholder text and posType 0, leaving t_school

@@ -273,7 +273,6 @@ Partial Public Class frmMain
                     frmSearch.isProduct = 1
                     frmSearch.addCart = 1
                     frmSearch.isBarcode = 1
-                    frmSearch.ShowDialog()
                 Else
                     'Get the customer with the ScannedBarCode and set as the Customer.
                     selectCustomer(barcodeData)

@@ -132,7 +132,7 @@ Partial Public Class frmMain
         frmInvoice.ShowDialog()
     End Sub
 
-    Private Sub POSOptionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub POSOptionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles POSOptionsToolStripMenuItem.Click
         If barcodeFlag = 1 Then
             enterKeyPressed()
             Exit Sub
@@ -140,7 +140,7 @@ Partial Public Class frmMain
         frmOptions.ShowDialog()
     End Sub
 
-    Private Sub CreateBarcodesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CreateBarcodesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateBarcodesToolStripMenuItem.Click
         If barcodeFlag = 1 Then
             enterKeyPressed()
             Exit Sub
@@ -150,7 +150,7 @@ Partial Public Class frmMain
         frmNotification.ShowDialog()
     End Sub
 
-    Private Sub UpdatePOSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdatePOSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdatePOSToolStripMenuItem.Click
         If barcodeFlag = 1 Then
             enterKeyPressed()
             Exit Sub
@@ -160,7 +160,7 @@ Partial Public Class frmMain
         frmNotification.ShowDialog()
     End Sub
 
-    Private Sub ActivateSoftwareToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ActivateSoftwareToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActivateSoftwareToolStripMenuItem.Click
         If barcodeFlag = 1 Then
             enterKeyPressed()
             Exit Sub
@@ -169,7 +169,7 @@ Partial Public Class frmMain
         frmActivate.ShowDialog()
     End Sub
 
-    Private Sub BackupDatabaseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackupDatabaseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackupDatabaseToolStripMenuItem.Click
         If barcodeFlag = 1 Then
             enterKeyPressed()
             Exit Sub
@@ -300,14 +300,14 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btnFirstPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFirstPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFirstPage.Click
         ' Passing 1 skips the more-products lookup.
         productPage -= 1
         showFirstNextPageButtons(1)
         populateAllProducts()
     End Sub
 
-    Private Sub btnNextPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNextPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNextPage.Click
         ' Passing 0 runs the more-products lookup for the new page.
         productPage += 1
         showFirstNextPageButtons(0)
@@ -414,7 +414,12 @@ Partial Public Class frmMain
     ''' Each button is found by which one holds focus. If none does, productClicked keeps its
     ''' earlier value.
     ''' </summary>
-    Private Sub btn_pro_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_pro_6.Click, btn_pro_4.Click, btn_pro_3.Click, btn_pro_2.Click, btn_pro_1.Click
+    Private Sub btn_pro_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_pro_1.Click, btn_pro_2.Click, btn_pro_3.Click, _
+        btn_pro_4.Click, btn_pro_5.Click, btn_pro_6.Click, btn_pro_7.Click, btn_pro_8.Click, btn_pro_9.Click, btn_pro_10.Click, _
+        btn_pro_11.Click, btn_pro_12.Click, btn_pro_13.Click, btn_pro_14.Click, btn_pro_15.Click, btn_pro_16.Click, _
+        btn_pro_17.Click, btn_pro_18.Click, btn_pro_19.Click, btn_pro_20.Click, btn_pro_21.Click, btn_pro_22.Click, _
+        btn_pro_23.Click, btn_pro_24.Click, btn_pro_25.Click, btn_pro_26.Click, btn_pro_27.Click, btn_pro_28.Click, _
+        btn_pro_29.Click, btn_pro_30.Click, btn_pro_31.Click, btn_pro_32.Click, btn_pro_33.Click, btn_pro_34.Click, btn_pro_35.Click
         If btn_pro_1.Focused = True Then productClicked = 1
         If btn_pro_2.Focused = True Then productClicked = 2
         If btn_pro_3.Focused = True Then productClicked = 3

@@ -366,7 +366,7 @@ Partial Public Class frmMain
 
     End Function
 
-    Private Sub btnMyCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnMyCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMyCustomer.Click
         If barcodeFlag = 1 Then
             enterKeyPressed()
         Else
@@ -378,14 +378,14 @@ Partial Public Class frmMain
             frmSearch.isCustomerMain = 0
         End If
     End Sub
-    Private Sub btnDelivery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDelivery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelivery.Click
         If barcodeFlag = 1 Then
             enterKeyPressed()
         Else
             frmDelivery.ShowDialog()
         End If
     End Sub
-    Private Sub lnkCustomerStatement_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnkCustomerStatement_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkCustomerStatement.LinkClicked
         If barcodeFlag = 1 Then
             enterKeyPressed()
         Else
@@ -393,7 +393,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub AddCustomerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddCustomerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddCustomerToolStripMenuItem.Click
         If barcodeFlag = 1 Then
             enterKeyPressed()
         Else
@@ -407,7 +407,7 @@ Partial Public Class frmMain
         End If
 
     End Sub
-    Private Sub EditCustomerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditCustomerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditCustomerToolStripMenuItem.Click
         If barcodeFlag = 1 Then
             enterKeyPressed()
         Else

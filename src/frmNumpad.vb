@@ -742,6 +742,7 @@ Public Class frmNumpad
         End If
     End Sub
     Private Sub frmNumpad_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        If barcodeFlag = 1 Then Exit Sub 'a card is being read: its keys belong to me_KeyPress
         If e.KeyCode = Keys.NumPad0 Or e.KeyCode = Keys.D0 Then
             btn_0_Click(sender, e)
             btnLogin.Select()

@@ -122,6 +122,28 @@ Public Class quickDAOImpl
         Return anyChange
     End Function
 
+    Public Function updateProductColor(ByVal ID As Integer, ByVal Column As Integer, ByVal color As String) As Integer Implements quickDAO.updateProductColor
+        Dim anyChange As Integer
+        Dim DBCommand As SqlCommand = New SqlCommand()
+        ' The colour of one button slot, written after updateProduct (which resets it to 'gray').
+        DBCommand.CommandText = "update quickProducts set color_" & Column & " = @color where ID = " & ID & ""
+        DBCommand.Parameters.AddWithValue("@color", If(color, "gray"))
+        DBCommand.Connection = DBConnection
+
+        Try
+            DBConnection.Open()
+            anyChange = DBCommand.ExecuteNonQuery()
+        Catch np As SqlException
+
+            errorDAO.insertError("XXX6 " + np.Message)
+
+        Finally
+            DBCommand.Connection.Close()
+        End Try
+
+        Return anyChange
+    End Function
+
     Public Function checkAnyMoreProducts(ByVal categoryID As Integer, ByVal lastID As Integer) As Integer Implements quickDAO.checkAnyMoreProducts
         ' Counts rows after lastID whose slot categoryID has a description and is shown. For
         ' example, categoryID 3 checks description_3 and t_show_3.

@@ -1,0 +1,10 @@
+#!/usr/bin/env bash
+# Builds everything and runs the tests under Mono on a virtual display. The tests start the SQL
+# Server stand-in themselves (tests/calvaDex.Tests/DatabaseFixture.vb).
+set -euo pipefail
+cd "$(dirname "$0")/.."
+dotnet build stubs/SqlServer/SqlServer.vbproj
+dotnet build tests/calvaDex.Tests/calvaDex.Tests.vbproj
+export MONO_IOMAP=all NTLM_USER_FILE="$PWD/stubs/SqlServer/ntlm_user"
+xvfb-run -a mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+  tests/calvaDex.Tests/bin/Debug/net48/calvaDex.Tests.dll "$@"
