@@ -344,6 +344,10 @@ Public Class Session
             Console.Error.WriteLine("error " & ex.Number & ": " & ex.Message & vbLf & "  in: " & current.Replace(vbCr, "").Replace(vbLf, " "))
             w.Error(ex.Number, 16, ex.Message)
             w.Done(2, 0, 0)
+        Catch ex As Exception
+            Console.Error.WriteLine("failed: " & ex.ToString() & vbLf & "  in: " & current)
+            w.Error(50000, 16, ex.Message)
+            w.Done(2, 0, 0)
         End Try
         vars.Clear() : varTypes.Clear()
     End Sub
@@ -645,7 +649,7 @@ Public Class Session
 
     ' CREATE TABLE name (columns, constraints) [ON [PRIMARY]] [TEXTIMAGE_ON [PRIMARY]]
     Private Sub CreateTable(src As List(Of Tok), w As TdsWriter)
-        Dim tr As New Translator(Me)
+        Dim tr As New Translator(Me) With {.Ci = False}
         Dim t = tr.Prep(src)
         Dim name = t(2).Text
         If t.Count < 4 OrElse Not t(3).IsOp("(") Then Throw New SqlError(102, "Incorrect syntax near '" & name & "'.")
@@ -675,7 +679,7 @@ Public Class Session
 
     ' ALTER TABLE t ADD col type ... | ADD CONSTRAINT x DEFAULT (v) FOR col | DROP COLUMN a, b | ALTER COLUMN col type
     Private Sub AlterTable(src As List(Of Tok))
-        Dim tr As New Translator(Me)
+        Dim tr As New Translator(Me) With {.Ci = False}
         Dim t = tr.Prep(src)
         Dim table = t(2).Text
         Dim verb = If(t.Count > 4, t(3).Text.ToUpperInvariant(), "")

@@ -257,6 +257,9 @@ Public Class Translator
     Private ReadOnly s As Session
     Public ReadOnly UsedParams As New HashSet(Of String)
     Public UsesSysDatabases As Boolean
+    ' Text values compare case-insensitively, as in a ..._CI_AS database, also where no column
+    ' collation reaches the compare (ISNULL(col, '') = @p). Off for DEFAULT expressions.
+    Public Ci As Boolean = True
 
     Private Class Node
         Public T As Tok                  ' a token, or Nothing for a bracket group
@@ -416,7 +419,7 @@ Public Class Translator
             If units.Count > 1 Then
                 Dim kinds = units.Select(Function(u) KindOf(nodes, u.Item1, u.Item2)).ToList()
                 If kinds.Contains("S"c) AndAlso Not kinds.Contains("N"c) Then
-                    sb.Append("TSDATE(").Append(String.Join(" || ", units.Select(Function(u) EmitUnit(nodes, u.Item1, u.Item2, True)))).Append(") ")
+                    sb.Append("TSDATE(").Append(String.Join(" || ", units.Select(Function(u) EmitUnit(nodes, u.Item1, u.Item2, True)))).Append(If(Ci, ") COLLATE NOCASE ", ") "))
                 Else
                     sb.Append(String.Join(" + ", units.Select(Function(u) EmitUnit(nodes, u.Item1, u.Item2, False)))).Append(" "c)
                 End If
@@ -456,10 +459,15 @@ Public Class Translator
                 If t.Text.Equals("@@ROWCOUNT", StringComparison.OrdinalIgnoreCase) Then Return "changes()"
                 UsedParams.Add(t.Text)
                 Dim v = s.Lookup(t.Text)
-                Return If(Not inChain AndAlso v IsNot Nothing AndAlso v.Kind = "S"c, "TSDATE(" & t.Text & ")", t.Text)
+                If inChain OrElse v Is Nothing OrElse v.Kind <> "S"c Then Return t.Text
+                Return "TSDATE(" & t.Text & ")" & If(Ci, " COLLATE NOCASE", "")
             Case TK.Str
                 Dim d As DateTime
-                Return If(TryUsDate(t.Text, d), "'" & Values.Iso(d) & "'", t.Sql())
+                Try
+                    If TryUsDate(t.Text, d) Then Return "'" & Values.Iso(d) & "'"
+                Catch ex As SqlError
+                End Try
+                Return t.Sql() & If(Ci AndAlso Not inChain, " COLLATE NOCASE", "")
             Case Else
                 Return t.Sql()
         End Select
