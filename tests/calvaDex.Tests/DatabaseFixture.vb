@@ -47,7 +47,9 @@ Public Class DatabaseFixture
         server = Process.Start(info)
         Dim line = server.StandardOutput.ReadLine()
         If line Is Nothing OrElse Not line.StartsWith("listening") Then Throw New Exception("SQL Server stand-in did not start: " & line)
-        server.BeginOutputReadLine()
+        Dim rest = server.StandardOutput
+        Dim drain As New Thread(Sub() rest.ReadToEnd()) With {.IsBackground = True}
+        drain.Start()
         System.Data.SqlClient.SqlConnection.ClearAllPools()
     End Sub
 
