@@ -133,7 +133,6 @@ Partial Class floorPlan
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "floorPlan"
-        Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Tickets"
         CType(Me.dgTicketOrders, System.ComponentModel.ISupportInitialize).EndInit()

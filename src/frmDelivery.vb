@@ -7,7 +7,7 @@ Public Class frmDelivery
     Sub me_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         If e.KeyChar = Chr(27) Then
             e.Handled = True
-            Me.Close()
+            Me.DialogResult = DialogResult.Cancel
         End If
     End Sub
 
@@ -19,7 +19,7 @@ Public Class frmDelivery
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         frmMain.deliveryAdd1 = Trim(t_address1.Text)
-        Me.Close()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub t_address1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles t_address1.KeyDown
@@ -30,6 +30,6 @@ Public Class frmDelivery
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        Me.Close()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class

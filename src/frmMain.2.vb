@@ -206,6 +206,7 @@ Partial Public Class frmMain
             Else
                 frmError.lblError.Text = "The Product ID you have entered (" & t_cartDTO.t_productIDProperty & ")" & vbNewLine & " doesn't exist in the database!"
                 frmError.btnCancel.Visible = False
+                frmError.ShowDialog()
 
             End If
         End With

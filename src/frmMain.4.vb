@@ -525,6 +525,7 @@ Partial Public Class frmMain
             txtAmountEntered.Text = (0).ToString("c", New CultureInfo("en-AU", False))
             txtChange.Text = removeDecimalDigit(CDbl(totalAccount + totalCash + totalEftpos - orderTotal).ToString("c", New CultureInfo("en-AU", False)), CDbl(totalAccount + totalCash + totalEftpos - orderTotal))
             theLabel = ""
+            AmountEntered = 0
             DotEntered = 0
         Else
             createOrder()

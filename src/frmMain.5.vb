@@ -420,6 +420,9 @@ Partial Public Class frmMain
         btn_pro_17.Click, btn_pro_18.Click, btn_pro_19.Click, btn_pro_20.Click, btn_pro_21.Click, btn_pro_22.Click, _
         btn_pro_23.Click, btn_pro_24.Click, btn_pro_25.Click, btn_pro_26.Click, btn_pro_27.Click, btn_pro_28.Click, _
         btn_pro_29.Click, btn_pro_30.Click, btn_pro_31.Click, btn_pro_32.Click, btn_pro_33.Click, btn_pro_34.Click, btn_pro_35.Click
+        ' Under Mono a click on the sale screen just after a dialog closes can leave the focus
+        ' elsewhere; the clicked button takes it here so the checks below find it.
+        CType(sender, Button).Focus()
         If btn_pro_1.Focused = True Then productClicked = 1
         If btn_pro_2.Focused = True Then productClicked = 2
         If btn_pro_3.Focused = True Then productClicked = 3

@@ -17,7 +17,7 @@ Public Class frmPayOrder
     Sub me_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         If e.KeyChar = Chr(27) Then
             e.Handled = True
-            Me.Close()
+            Me.DialogResult = DialogResult.Cancel
         End If
     End Sub
 
@@ -99,10 +99,10 @@ Public Class frmPayOrder
         Catch ex As Exception
             orderDAO.errorDAO.insertError("X3 " & ex.Message)
         End Try
-        Me.Close()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        Me.Close()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class

@@ -171,8 +171,7 @@ Public Class frmSalesReport
             sqlDateUntil = CStr(date_) + "/" + CStr(monthNum) + "/" + CStr(yearNum)
         End If
 
-        ' For Payment Type neither branch runs and groupCode keeps its default 0, so the export is
-        ' grouped as for Product.
+        ' Payment Type is exported from its own report: each method and the amount paid.
         Dim groupCode As Integer
         If cboGroupBy.Text = "Product" Then
             groupCode = 0
@@ -180,7 +179,13 @@ Public Class frmSalesReport
             groupCode = 1
         End If
 
-        reportList = print.printSalesReport(sqlDateFrom, sqlDateUntil, groupCode)
+        If cboGroupBy.Text = "Payment Type" Then
+            For Each paymentRow As printPaymentTypeReportDTO In print.printPaymentTypeReport(sqlDateFrom, sqlDateUntil)
+                reportList.Add(New printSalesReportDTO With {.t_productProperty = paymentRow.t_productProperty, .t_valueProperty = paymentRow.t_valueProperty})
+            Next
+        Else
+            reportList = print.printSalesReport(sqlDateFrom, sqlDateUntil, groupCode)
+        End If
 
         Dim excelList As New List(Of salesReportDTO)
         ' Only GST, product, profit, quantity and value are copied, and they become the

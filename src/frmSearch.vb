@@ -20,15 +20,20 @@ Public Class frmSearch
     Public isOrder As Integer
     Public isCustomer As Integer
     Public isCustomerMain As Integer
+    Private caller As Form
 
     Sub me_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         If e.KeyChar = Chr(27) Then
             e.Handled = True
-            Me.Close()
+            Me.DialogResult = DialogResult.Cancel
         End If
     End Sub
 
     Private Sub frmSearch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        caller = Form.ActiveForm
+        ' enterKeyPressed fills t_search for every scan, also a loyalty card that never opens this
+        ' window, so only a scan keeps its text.
+        If isBarcode = 0 Then t_search.Text = ""
         cmbSearchOption.Items.Clear()
         dgResults.Columns.Clear()
         ' isPayOrder comes with isBarcode from a scanned ticket, so it is tested first.
@@ -89,6 +94,12 @@ Public Class frmSearch
         isCustomerMain = 0
         t_search.Text = ""
         dgResults.Rows.Clear()
+        ' Mono does not give the keyboard back to the window that opened this one, so the next scan
+        ' would be lost: its focused control takes the focus again once this window has gone.
+        If caller IsNot Nothing AndAlso caller.ActiveControl IsNot Nothing Then
+            Dim callerControl As Control = caller.ActiveControl
+            caller.BeginInvoke(New MethodInvoker(Sub() callerControl.Focus()))
+        End If
     End Sub
 
     Sub setColumns(ByVal ParamArray headers() As String)
@@ -183,7 +194,7 @@ Public Class frmSearch
         Else
             frmMaintainCustomers.customerID = theID
         End If
-        Me.Close()
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     ''' <summary>
@@ -246,6 +257,6 @@ Public Class frmSearch
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        Me.Close()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class

@@ -26,7 +26,9 @@ Public Class frmSelectSubProduct
     End Sub
 
     Private Sub frmMaintainClients_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Me.Dispose()
+        ' Disposed once the closing click is over: under Mono a grid disposed inside its own click
+        ' throws and keeps the mouse, so the sale screen takes no more clicks.
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
     End Sub
 
     Private Sub frmSelectStaff_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load

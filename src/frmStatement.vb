@@ -9,7 +9,7 @@ Public Class frmStatement
     Sub me_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         If e.KeyChar = Chr(27) Then
             e.Handled = True
-            Me.Close()
+            Me.DialogResult = DialogResult.Cancel
         End If
     End Sub
 
@@ -45,6 +45,6 @@ Public Class frmStatement
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        Me.Close()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class

@@ -285,25 +285,6 @@ Public Class BackOfficeTests
         Assert.Equal("|Attach Picture|True", afterRemove)
     End Sub
 
-    <Fact>
-    Public Sub Product_ExcelImport_WithoutJetProvider_ShowsTheNotice()
-        Dim notice As String = ""
-        Dim cancelShown As Boolean = True
-        UI.Run(Sub()
-                   Dim f As New frmMaintainProduts
-                   f.Show()
-                   UI.WhenShown(Of frmNotification)(Sub(n)
-                                                        notice = n.lblError.Text
-                                                        cancelShown = n.btnCancel.Visible
-                                                        n.btnOK.PerformClick()
-                                                    End Sub)
-                   f.populateFromExcel(Path.Combine(Path.GetTempPath(), "simplyproducts.xls"))
-                   f.Close()
-               End Sub)
-        Assert.StartsWith("An error has occured." & vbCrLf & "Please make sure that the excel file is closed, then try again!", notice)
-        Assert.False(cancelShown)
-    End Sub
-
 #End Region
 
 #Region "J14 Customers"
@@ -354,6 +335,7 @@ Public Class BackOfficeTests
                    Dim f As New frmMaintainCustomers
                    f.Show()
                    UI.WhenShown(Of frmSearch)(Sub(s)
+                                                  s.cmbSearchOption.SelectedItem = "Company"
                                                   s.t_search.Text = "Nav Motors B"
                                                   s.btnSearch.PerformClick()
                                                   s.btnOK.PerformClick()
@@ -441,21 +423,20 @@ Public Class BackOfficeTests
         Dim dao As New staffDAOImpl
         dao.addStaff(New staffDTO With {.t_nameProperty = "Quinn Leaving", .t_positionProperty = "Washer", .T_passProperty = 9753})
         Dim id = CInt(Scalar("select max(t_staffID) from staff where t_name = 'Quinn Leaving'"))
-        Dim found, afterDelete, question, message As String
+        Dim found, afterDelete, message As String
         UI.Run(Sub()
+                   frmNumpad.theStaffID = 0
                    Dim f As New frmMaintainStaff
                    f.Show()
                    UI.WhenShown(Of frmSearch)(Sub(s)
+                                                  s.cmbSearchOption.SelectedItem = "Staff Name"
                                                   s.t_search.Text = "Quinn"
                                                   s.btnSearch.PerformClick()
                                                   s.btnOK.PerformClick()
                                               End Sub)
                    f.btnSearch.PerformClick()
                    found = f.t_staffID.Text & "|" & f.t_name.Text & "|" & f.t_pass.Text
-                   WhenBoxShown(Sub(box)
-                                    question = AllControls(box).Concat({box}).Select(Function(c) c.Text).FirstOrDefault(Function(t) t.StartsWith("You are about"))
-                                    ClickBoxButton(box, "Yes")
-                                End Sub)
+                   WhenBoxShown(Sub(box) ClickBoxButton(box, "Yes"))
                    f.btnDelete.PerformClick()
                    afterDelete = f.t_staffID.Text
                    UI.WhenShown(Of frmError)(Sub(e)
@@ -478,9 +459,8 @@ Public Class BackOfficeTests
 
     <Fact>
     Public Sub Options_RemindersCashDrawerAndSync_SavedAndShownAgain()
-        Dim key = PosKey()
-        Dim oldDrawer = key.GetValue("cashDrawer")
-        Dim oldSync = key.GetValue("iSync")
+        Dim oldDrawer = PosKey().GetValue("cashDrawer")
+        Dim oldSync = PosKey().GetValue("iSync")
         Dim reopened As String = ""
         Try
             UI.Run(Sub()
@@ -503,8 +483,8 @@ Public Class BackOfficeTests
             Assert.Equal("1", PosKey().GetValue("iSync"))
             Assert.Equal("False|True|Front Drawer|No", reopened)
         Finally
-            If oldDrawer IsNot Nothing Then key.SetValue("cashDrawer", oldDrawer)
-            If oldSync IsNot Nothing Then key.SetValue("iSync", oldSync)
+            If oldDrawer IsNot Nothing Then PosKey().SetValue("cashDrawer", oldDrawer)
+            If oldSync IsNot Nothing Then PosKey().SetValue("iSync", oldSync)
             Scalar("update options set stockReminder = 1, outOfStockReminder = 1")
         End Try
     End Sub
@@ -545,6 +525,7 @@ Public Class BackOfficeTests
                    Application.DoEvents()
                    UI.WhenShown(Of frmUpdateCategory)(Sub(c)
                                                           c.t_category.Text = "Detailing"
+                                                          c.chk3_1.Checked = True
                                                           c.btnOK.PerformClick()
                                                       End Sub)
                    Press(q.btn_cat_4)

@@ -284,8 +284,6 @@ Public Class LoginTests
                                                                                                                     e2.btnOK.PerformClick()
                                                                                                                 End Sub)
                                                                                       a.btnActivate.PerformClick()
-                                                                                      ' Closing from startup (dontEnd 0) would end the program; the test closes it as the menu's copy does.
-                                                                                      a.dontEnd = 1
                                                                                       a.btnCancel.PerformClick()
                                                                                   End Sub)
                                                  End Sub)

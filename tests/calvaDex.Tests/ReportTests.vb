@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Text.RegularExpressions
 Imports calvaDex.DAO.Printing
 Imports calvaDex.DAO.Product
@@ -10,8 +9,8 @@ Imports CrystalDecisions.CrystalReports.Engine
 
 ''' <summary>
 ''' J20 sales report (by product, staff, payment type), J21 stock report (all items, low stock),
-''' J22 till report and the Excel export, over two sales made on frmMain by a staff member of
-''' their own; and the receipt (printSmallReceipt + doPrint.printReceipt) of the first sale.
+''' J22 till report and the Excel export, over two sales made on the sale screen by a staff member
+''' of their own; and the receipt (printSmallReceipt + doPrint.printReceipt) of the first sale.
 ''' Sale 1 (cash): 2 x Report Wash (22.00 inc 10% GST, cost 5.00) and 1 x Report Polish (33.00,
 ''' cost 12.00) = 77.00, GST 7.00. Sale 2 (Eftpos): 1 x Report Wash = 22.00, GST 2.00.
 ''' </summary>
@@ -75,13 +74,11 @@ Public Class ReportTests
         Return captured.ToString()
     End Function
 
-    ''' <summary>Sells the products on frmMain (its default instance) and pays in full; returns the printed receipt.</summary>
+    ''' <summary>Sells one of each product on the sale screen (frmMain's default instance) and pays in full; returns the printed receipt.</summary>
     Private Shared Function Sell(method As String, ParamArray productIDs As Integer()) As String
-        Dim myProject = GetType(frmNumpad).Assembly.GetType("calvaDex.My.MyProject")
-        Dim forms = myProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        Dim main = CType(forms.GetType().GetProperty("frmMain").GetValue(forms), frmMain)
         frmNumpad.theStaffID = staffID
         frmNumpad.theStaffName = StaffName
+        Dim main = calvaDex.My.MyProject.Forms.frmMain
         main.Show()
         For Each id In productIDs
             main.updateCart(id, 0)

@@ -57,8 +57,13 @@ Public Class SearchTests
 
     ''' <summary>Opens the sale screen as the login does (its default instance, Load included).</summary>
     Private Shared Function OpenMain() As frmMain
+        ' The program parses its own en-AU money texts ("$7.50") back with CDbl.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-AU")
+        frmNumpad.theStaffID = 1000
+        frmNumpad.theStaffName = "Tester"
         Dim main = DefaultForm(Of frmMain)()
         main.Show()
+        Application.DoEvents()
         Return main
     End Function
 
@@ -222,9 +227,16 @@ Public Class SearchTests
         Dim customerID = NewCustomer("Sparkle Fleet " & tag, 0, 0, 0)
         UI.Run(Sub()
                    Dim main = OpenMain()
-                   ' Cancelling the search leaves the Cash Sale customer.
-                   UI.WhenShown(Of frmSearch)(Sub(s) s.btnCancel.PerformClick())
+                   ' A card scan leaves its number in t_search without opening the search; the
+                   ' next search starts empty. Cancelling it leaves the Cash Sale customer.
+                   Scan(main, "55" & tag)
+                   Dim firstText As String = Nothing
+                   UI.WhenShown(Of frmSearch)(Sub(s)
+                                                  firstText = s.t_search.Text & "|" & s.cmbSearchOption.Text
+                                                  s.btnCancel.PerformClick()
+                                              End Sub)
                    main.btnMyCustomer.PerformClick()
+                   Assert.Equal("|Show All", firstText)
                    Assert.Equal(1000, frmMain.customerID)
 
                    UI.WhenShown(Of frmSearch)(Sub(s)

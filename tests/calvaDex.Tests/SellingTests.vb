@@ -59,6 +59,9 @@ Public Class SellingTests
 
     ''' <summary>frmMain shown as doLogin leaves it (default instance, admin staff member).</summary>
     Private Shared Function ShowMain() As frmMain
+        ' The program is written for an Australian machine: it parses its en-AU money texts
+        ' ("$7.50") back with CDbl.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-AU")
         frmNumpad.theStaffID = 1000
         frmNumpad.theStaffName = "Tester"
         Common.Constants.isAdmin = 1
@@ -89,7 +92,7 @@ Public Class SellingTests
 
     ''' <summary>Picks a row of a grid as a mouse click on its first visible cell does.</summary>
     Private Shared Sub ClickRow(grid As DataGridView, row As Integer, Optional doubleClick As Boolean = False)
-        Dim column = grid.Columns.GetFirstColumn(DataGridViewElementStates.Visible).Index
+        Dim column = grid.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index
         grid.CurrentCell = grid.Rows(row).Cells(column)
         grid.ClearSelection()
         grid.Rows(row).Selected = True
@@ -117,15 +120,15 @@ Public Class SellingTests
 
     <Fact>
     Public Sub CashSaleOfSeveralProducts_RecordsTotalsGstChangeItemsPaymentAndStock()
-        Dim waxID = StockProduct("Wax Tin", 10, 2, 1)
+        Dim waxID = StockProduct("Wax Tin", 10, 2, 8)
         Dim change As String = ""
         Dim receipt As String = ""
         Dim orderID As Integer
         UI.Run(Sub()
                    Dim main = ShowMain()
                    Press(main.btn_cat_5)
-                   Press(main.btn_pro_1)
-                   Press(main.btn_pro_1)
+                   Press(main.btn_pro_8)
+                   Press(main.btn_pro_8)
                    Press(main.btn_cat_2)
                    Press(main.btn_pro_1) ' Coca Cola - 350ml, 2.20
                    Key(main, "50")
@@ -158,7 +161,7 @@ Public Class SellingTests
 
     <Fact>
     Public Sub ProductPages_NextAndFirstPage_AndCategoryPages()
-        StockProduct("Wax Tin", 10, 2, 1)
+        StockProduct("Wax Tin", 10, 2, 8)
         StockProduct("Page Two Polish", 10, 2, 36)
         Dim firstPage, secondPage, backAgain, categoryPage2 As String
         Dim nextShown, nextShownOnPage2 As Boolean
@@ -166,7 +169,7 @@ Public Class SellingTests
         UI.Run(Sub()
                    Dim main = ShowMain()
                    Press(main.btn_cat_5)
-                   firstPage = main.btn_pro_1.Text
+                   firstPage = main.btn_pro_8.Text
                    nextShown = main.btnNextPage.Visible
                    Press(main.btnNextPage)
                    secondPage = main.btn_pro_1.Text
@@ -174,7 +177,7 @@ Public Class SellingTests
                    Press(main.btn_pro_1)
                    added = Cart(main).Last().t_productProperty
                    Press(main.btnFirstPage)
-                   backAgain = main.btn_pro_1.Text
+                   backAgain = main.btn_pro_8.Text
                    Press(main.btn_down)
                    categoryPage2 = main.btn_cat_1.Text & "|" & main.btn_up.Visible
                    main.Dispose()
@@ -255,13 +258,13 @@ Public Class SellingTests
 
     <Fact>
     Public Sub Discount_TenPercentOff_PaidByEftposInFull()
-        StockProduct("Wax Tin", 10, 2, 1)
+        StockProduct("Wax Tin", 10, 2, 8)
         Dim orderID As Integer
         UI.Run(Sub()
                    Dim main = ShowMain()
                    Press(main.btn_cat_5)
-                   Press(main.btn_pro_1)
-                   Press(main.btn_pro_1)
+                   Press(main.btn_pro_8)
+                   Press(main.btn_pro_8)
                    UI.WhenShown(Of frmDiscountOrder)(Sub(f) f.btn_10.PerformClick())
                    Press(main.btnAddDiscount)
                    UI.WhenShown(Of frmChange)(Sub(f) f.btnOK.PerformClick())
@@ -278,7 +281,7 @@ Public Class SellingTests
 
     <Fact>
     Public Sub PayLaterOnAChosenTicket_ShowsOnTheTicketMap()
-        StockProduct("Wax Tin", 10, 2, 1)
+        StockProduct("Wax Tin", 10, 2, 8)
         Dim ticketText As String = ""
         Dim mapButton As String = ""
         Dim mapOrders As Integer
@@ -290,7 +293,7 @@ Public Class SellingTests
                    Press(main.btnSelectTable)
                    ticketText = main.btnSelectTable.Text
                    Press(main.btn_cat_5)
-                   Press(main.btn_pro_1)
+                   Press(main.btn_pro_8)
                    receipt = Printed(Sub() Press(main.btnAccount))
                    orderID = LastOrderID()
                    UI.WhenShown(Of floorPlan)(Sub(f)
@@ -314,7 +317,7 @@ Public Class SellingTests
 
     <Fact>
     Public Sub PartPaymentByEftpos_ThenTheRestInCash()
-        StockProduct("Wax Tin", 10, 2, 1)
+        StockProduct("Wax Tin", 10, 2, 8)
         Dim dueAfterPart As String = ""
         Dim ordersAfterPart, orderID As Integer
         Dim dueAfterUnkeyedCash As String = ""
@@ -322,19 +325,23 @@ Public Class SellingTests
         UI.Run(Sub()
                    Dim main = ShowMain()
                    Press(main.btn_cat_5)
-                   Press(main.btn_pro_1)
-                   Press(main.btn_pro_1)
+                   Press(main.btn_pro_8)
+                   Press(main.btn_pro_8)
                    Key(main, "15")
                    Press(main.btnEftpos)
                    dueAfterPart = main.txtTotal.Text
                    ordersAfterPart = LastOrderID()
-                   ' Cash pressed with nothing keyed must not tender the 15.00 keyed before.
-                   Press(main.btnCash)
-                   dueAfterUnkeyedCash = main.txtTotal.Text
-                   ordersAfterUnkeyedCash = LastOrderID()
-                   Key(main, "10")
+                   ' Cash pressed with nothing keyed must not tender the 15.00 keyed before. The
+                   ' change box of a sale made by mistake is closed too, so the test goes on.
                    UI.WhenShown(Of frmChange)(Sub(f) f.btnOK.PerformClick())
                    Printed(Sub() Press(main.btnCash))
+                   dueAfterUnkeyedCash = main.txtTotal.Text
+                   ordersAfterUnkeyedCash = LastOrderID()
+                   If ordersAfterUnkeyedCash = ordersAfterPart Then
+                       Key(main, "10")
+                       UI.WhenShown(Of frmChange)(Sub(f) f.btnOK.PerformClick())
+                       Printed(Sub() Press(main.btnCash))
+                   End If
                    orderID = LastOrderID()
                    main.Dispose()
                End Sub)
@@ -377,25 +384,24 @@ Public Class SellingTests
     <Fact>
     Public Sub UnknownProductID_IsReported_AndTheNextQuestionStillOffersCancel()
         StockProduct("Last Tin", 0, 0, 2)
-        Dim unknown As String = ""
-        Dim cancelOffered As Boolean
+        Dim boxes As New List(Of String)
         UI.Run(Sub()
                    Dim main = ShowMain()
-                   UI.WhenShown(Of frmError)(Sub(f)
-                                                 unknown = f.lblError.Text
-                                                 f.btnOK.PerformClick()
-                                             End Sub)
+                   ' Each box shown is noted with whether it offers Cancel, and answered.
+                   Dim answer = Sub(f As frmError)
+                                    boxes.Add(f.btnCancel.Visible & " " & f.lblError.Text)
+                                    If f.btnCancel.Visible Then f.btnCancel.PerformClick() Else f.btnOK.PerformClick()
+                                End Sub
+                   UI.WhenShown(Of frmError)(answer)
                    main.updateCart(999999, 0)
                    Press(main.btn_cat_5)
-                   UI.WhenShown(Of frmError)(Sub(f)
-                                                 cancelOffered = f.btnCancel.Visible
-                                                 f.btnCancel.PerformClick()
-                                             End Sub)
-                   Press(main.btn_pro_2)
+                   UI.WhenShown(Of frmError)(answer)
+                   Press(main.btn_pro_2) ' none in stock: asked whether to add it anyway
                    main.Dispose()
                End Sub)
-        Assert.Contains("doesn't exist in the database!", unknown)
-        Assert.True(cancelOffered)
+        Assert.Equal(2, boxes.Count)
+        Assert.Contains("doesn't exist in the database!", boxes(0))
+        Assert.StartsWith("True You are about to add: 1 (Last Tin).", boxes(1))
     End Sub
 
     <Fact>

@@ -34,11 +34,15 @@ Public Class cartDTO
 
     Private t_ignoreStock As Integer
 
-    Public Property BarcodeByteProperty() As Byte()
+    ''' <summary>
+    ''' Typed Object, though it holds a Byte(): Mono's DataGridView makes no column for an array
+    ''' property, and frmMain's cart grid finds its columns by position (this one is column 0).
+    ''' </summary>
+    Public Property BarcodeByteProperty() As Object
         Get
             Return barcodeByte
         End Get
-        Set(ByVal value As Byte())
+        Set(ByVal value As Object)
             barcodeByte = value
         End Set
 
