@@ -12,6 +12,6 @@ dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --data "$data" > "$log" &
 server=$!
 trap 'kill $server' EXIT
 until grep -q listening "$log"; do kill -0 $server; sleep 0.2; done
-export MONO_IOMAP=all NTLM_USER_FILE="$PWD/stubs/SqlServer/ntlm_user"
+export LANG=en_AU.UTF-8 MONO_IOMAP=all NTLM_USER_FILE="$PWD/stubs/SqlServer/ntlm_user"
 cd src/bin/Debug/net48
 if [ -n "${DISPLAY:-}" ]; then mono calvaDex.exe; else xvfb-run -a mono calvaDex.exe; fi

@@ -6,7 +6,7 @@ set -euo pipefail
 cd "$(dirname "$0")/.."
 dotnet build stubs/SqlServer/SqlServer.vbproj
 dotnet build tests/calvaDex.Tests/calvaDex.Tests.vbproj
-export MONO_IOMAP=all NTLM_USER_FILE="$PWD/stubs/SqlServer/ntlm_user" MONO_REGISTRY_PATH="$(mktemp -d)"
+export LANG=en_AU.UTF-8 MONO_IOMAP=all NTLM_USER_FILE="$PWD/stubs/SqlServer/ntlm_user" MONO_REGISTRY_PATH="$(mktemp -d)"
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 unshare -n bash -c 'ip link set lo up && exec xvfb-run -a mono "$0" "$@"' "$runner" \
   tests/calvaDex.Tests/bin/Debug/net48/calvaDex.Tests.dll "$@"
