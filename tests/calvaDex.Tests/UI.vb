@@ -4,7 +4,7 @@ Imports System.Threading
 ''' each modal dialog answered when it shows.</summary>
 Public Module UI
     ''' <summary>Runs action on a new STA thread, so each test gets its own default form instances,
-    ''' and rethrows what it threw.</summary>
+    ''' and rethrows what it threw. A dialog left open fails the test after two minutes.</summary>
     Public Sub Run(action As Action)
         Dim failure As Exception = Nothing
         Dim worker As New Thread(Sub()
@@ -15,8 +15,9 @@ Public Module UI
                                      End Try
                                  End Sub)
         worker.SetApartmentState(ApartmentState.STA)
+        worker.IsBackground = True
         worker.Start()
-        worker.Join()
+        If Not worker.Join(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("A dialog was left open.")
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
@@ -26,7 +27,7 @@ Public Module UI
         Dim timer As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms
-                                       If TypeOf f Is T AndAlso f.Visible Then
+                                       If TypeOf f Is T AndAlso f.Visible AndAlso Not f.InvokeRequired Then
                                            timer.Stop()
                                            timer.Dispose()
                                            answer(CType(f, T))
