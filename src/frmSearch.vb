@@ -64,11 +64,11 @@ Public Class frmSearch
             setColumns("Customer ID", "Company", "Name", "Phone", "Rego")
         End If
 
-        ' A scan searches by its code; an empty box lists everything; typed text searches the
-        ' first option. An empty "Product Description" matches every product.
+        ' A scan searches by its code; otherwise everything is listed (an empty "Product
+        ' Description" matches every product).
         If isBarcode = 1 And isProduct = 1 Then
             cmbSearchOption.SelectedItem = "Barcode"
-        ElseIf isBarcode = 0 And t_search.Text = "" And cmbSearchOption.Items.Contains("Show All") Then
+        ElseIf isBarcode = 0 And cmbSearchOption.Items.Contains("Show All") Then
             cmbSearchOption.SelectedItem = "Show All"
         Else
             cmbSearchOption.SelectedIndex = 0

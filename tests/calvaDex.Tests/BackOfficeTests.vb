@@ -20,6 +20,8 @@ Public Class BackOfficeTests
 
     Public Sub New(fixture As DatabaseFixture)
         Me.fixture = fixture
+        ' As on a machine that has run before: the first options read otherwise stops on a MsgBox.
+        If PosKey().GetValue("cashDrawer") Is Nothing Then PosKey().SetValue("cashDrawer", "CashDrawer1")
     End Sub
 
 #Region "Helpers"

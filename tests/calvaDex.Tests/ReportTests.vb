@@ -48,6 +48,11 @@ Public Class ReportTests
         Return String.Format("{0:C}", amount)
     End Function
 
+    ''' <summary>An amount as the sale screen's thread (en-AU) formats it.</summary>
+    Private Shared Function Dollars(amount As Double) As String
+        Return amount.ToString("C", New Globalization.CultureInfo("en-AU"))
+    End Function
+
     Private Shared Function AddProduct(name As String, line1 As String, price As Double, cost As Double, stock As Integer, notify As Integer) As Integer
         Dim dao As New ProductDAOImpl
         dao.addProduct(New productDTO With {.t_productProperty = name, .t_line1Property = line1, .t_line2Property = "", .t_categoryProperty = "Report Shelf",
@@ -78,6 +83,8 @@ Public Class ReportTests
     Private Shared Function Sell(method As String, ParamArray productIDs As Integer()) As String
         frmNumpad.theStaffID = staffID
         frmNumpad.theStaffName = StaffName
+        ' The sale screen writes and reads back its amounts in Australian dollars.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-AU")
         Dim main = calvaDex.My.MyProject.Forms.frmMain
         main.Show()
         For Each id In productIDs
@@ -169,10 +176,10 @@ Public Class ReportTests
         Dim lines = Regex.Match(firstReceipt, "formula 1: (.*)").Groups(1).Value.Trim()
         Dim prices = Regex.Match(firstReceipt, "formula 0: (.*)").Groups(1).Value.Trim()
         Assert.Equal("'1 x Report Wash (Sedan)' + chr(10) + '1 x Report Wash (Sedan)' + chr(10) + '1 x Report Polish' + chr(10) + 'Subtotal (3 items)'", lines)
-        Assert.Equal("'" & Money(20) & "' + chr(10) + '" & Money(20) & "' + chr(10) + '" & Money(30) & "' + chr(10) + '" & Money(70) & "'", prices)
-        Assert.Contains("T_gstProperty=" & Money(7) & " ", firstReceipt)
-        Assert.Contains("T_totalProperty=" & Money(77) & " ", firstReceipt)
-        Assert.Contains("T_paymentProperty=Cash: " & Money(77) & ". ", firstReceipt)
+        Assert.Equal("'" & Dollars(20) & "' + chr(10) + '" & Dollars(20) & "' + chr(10) + '" & Dollars(30) & "' + chr(10) + '" & Dollars(70) & "'", prices)
+        Assert.Contains("T_gstProperty=" & Dollars(7) & " ", firstReceipt)
+        Assert.Contains("T_totalProperty=" & Dollars(77) & " ", firstReceipt)
+        Assert.Contains("T_paymentProperty=Cash: " & Dollars(77) & ". ", firstReceipt)
         Assert.Contains("served by " & StaffName, firstReceipt)
         Assert.Contains("T_businessNameProperty=" & Common.Constants.invoiceDTO.t_businessNameProperty & " ", firstReceipt)
     End Sub
