@@ -396,9 +396,9 @@ Partial Public Class frmMain
         Else
             frmDiscountOrder.orderTotal = orderTotal
             frmDiscountOrder.ShowDialog()
-            ' Only positive amounts are applied. Discounts are stored as negatives and add up: two
+            ' A discount is stored as a negative and a raise ("+") as a positive, and they add up: two
             ' $5.00 discounts give orderDiscountExtra = -10.
-            If frmDiscountOrder.theAmount > 0 Then
+            If frmDiscountOrder.theAmount <> 0 Then
                 orderDiscountExtra = orderDiscountExtra + (frmDiscountOrder.theAmount * -1)
                 Call populateDatagridBG()
             End If

@@ -51,6 +51,8 @@ Public Class frmNumpad
                 End If
                 SendMailMessage(theError)
             End If
+        Else
+            readWriteCheckRegistry()
         End If
         Panel1.Location = New Size((Screen.PrimaryScreen.Bounds.Width / 2) - 110, (Screen.PrimaryScreen.Bounds.Height / 2) - 180)
         pnlImportant.Location = New Size((Screen.PrimaryScreen.Bounds.Width) - 210, (Screen.PrimaryScreen.Bounds.Height) - 250)

@@ -88,11 +88,15 @@ Public Class LoginTests
     ''' </summary>
     Private Shared Function LoginAndLeave(numpad As frmNumpad, login As Action, inMain As Action(Of frmMain)) As String
         Dim welcome As String = ""
+        Dim main As frmMain = Nothing
         UI.WhenShown(Of frmMain)(Sub(m)
+                                     main = m
                                      welcome = m.lblLoginName.Text
                                      inMain(m)
                                  End Sub)
         login()
+        ' Disposed here, as the other tests do, so that Mono's finalizer doesn't meet it at exit.
+        If main IsNot Nothing Then main.Dispose()
         Return welcome
     End Function
 
@@ -247,32 +251,40 @@ Public Class LoginTests
         Assert.Equal("Welcome, Sam.", welcome)
     End Sub
 
+    ''' <summary>
+    ''' Every start runs the 14-day check, not only the first: within the trial the numpad shows the
+    ''' trial panel; past it, the expiry message and frmActivate, which refuses a made-up key, and
+    ''' even an admin login leaves payments and reports locked.
+    ''' </summary>
     <Fact>
-    Public Sub TrialPanel_And_Expiry_ActivateWithoutKeyStaysLocked()
+    Public Sub EachStart_TrialPanel_ThenExpiry_ActivateWithoutKeyStaysLocked()
+        EnsureStaff("Boss", 4321, 1)
         Dim trialPanel As Boolean = False
         Dim importantShown As Boolean = False
         Dim expiredMessage As String = ""
         Dim offeredNumber As String = ""
         Dim refused As String = ""
-        Dim cashLocked As Boolean = False
+        Dim unlocked As String = "frmMain never opened"
         Try
+            Using key = Registry.LocalMachine.CreateSubKey(RegistryPath)
+                key.SetValue("exe_path", "wilplda.dll")
+                key.SetValue("local_date", Now.AddDays(-3))
+            End Using
             UI.Run(Sub()
                        Dim numpad = ShowNumpad()
-                       Using key = Registry.LocalMachine.OpenSubKey(RegistryPath, True)
-                           key.SetValue("exe_path", "wilplda.dll")
-                           key.SetValue("local_date", Now.AddDays(-3))
-                       End Using
-                       numpad.readWriteCheckRegistry()
                        trialPanel = numpad.pnlImportant.Visible
                        UI.WhenShown(Of frmImportant)(Sub(f)
                                                          importantShown = True
                                                          f.btnOK.PerformClick()
                                                      End Sub)
                        numpad.showImportant()
+                       numpad.Close()
+                   End Sub)
 
-                       Using key = Registry.LocalMachine.OpenSubKey(RegistryPath, True)
-                           key.SetValue("local_date", Now.AddDays(-15))
-                       End Using
+            Using key = Registry.LocalMachine.OpenSubKey(RegistryPath, True)
+                key.SetValue("local_date", Now.AddDays(-15))
+            End Using
+            UI.Run(Sub()
                        UI.WhenShown(Of frmError)(Sub(e)
                                                      expiredMessage = e.lblError.Text
                                                      e.btnOK.PerformClick()
@@ -287,8 +299,13 @@ Public Class LoginTests
                                                                                       a.btnCancel.PerformClick()
                                                                                   End Sub)
                                                  End Sub)
-                       numpad.readWriteCheckRegistry()
-                       cashLocked = Not DefaultForm(Of frmMain)().btnCash.Enabled
+                       Dim numpad = ShowNumpad()
+                       LoginAndLeave(numpad, Sub() TypeKeys(numpad, "4321" & vbCr),
+                                     Sub(m)
+                                         unlocked = String.Join(",", From c In New Object() {m.btnCash, m.btnEftpos, m.btnAccount, m.SalesReportToolStripMenuItem, m.StockReportToolStripMenuItem, m.TillReportToolStripMenuItem}
+                                                                     Where c.Enabled Select c.Name)
+                                         m.Close()
+                                     End Sub)
                        numpad.Close()
                    End Sub)
             Assert.True(trialPanel)
@@ -296,7 +313,7 @@ Public Class LoginTests
             Assert.StartsWith("Your software has expired", expiredMessage)
             Assert.Equal("0", offeredNumber)
             Assert.StartsWith("This activation key is not valid.", refused)
-            Assert.True(cashLocked)
+            Assert.Equal("", unlocked)
             Assert.Equal(1, Common.Constants.isExpired)
             Assert.Equal("wilpldc.dll", RegistryValue("exe_path"))
         Finally

@@ -257,9 +257,10 @@ Public Class SellingTests
     End Function
 
     <Fact>
-    Public Sub Discount_TenPercentOff_PaidByEftposInFull()
+    Public Sub Discount_TenPercentOff_PaidByEftposInFull_ThenPlusRaisesTheTotal()
         StockProduct("Wax Tin", 10, 2, 8)
-        Dim orderID As Integer
+        Dim orderID, raisedID As Integer
+        Dim raisedReceipt As String = ""
         UI.Run(Sub()
                    Dim main = ShowMain()
                    Press(main.btn_cat_5)
@@ -270,6 +271,17 @@ Public Class SellingTests
                    UI.WhenShown(Of frmChange)(Sub(f) f.btnOK.PerformClick())
                    Printed(Sub() Press(main.btnEftpos))
                    orderID = LastOrderID()
+
+                   Press(main.btn_pro_8)
+                   UI.WhenShown(Of frmDiscountOrder)(Sub(f)
+                                                         f.btnPlus.PerformClick()
+                                                         f.t_discount.Text = "5"
+                                                         f.btnApply.PerformClick()
+                                                     End Sub)
+                   Press(main.btnAddDiscount)
+                   UI.WhenShown(Of frmChange)(Sub(f) f.btnOK.PerformClick())
+                   raisedReceipt = Printed(Sub() Press(main.btnCash))
+                   raisedID = LastOrderID()
                    main.Dispose()
                End Sub)
         Assert.Equal(19.8, CDbl(Scalar("select t_orderTotal from orders where t_orderID = " & orderID)), 2)
@@ -277,6 +289,9 @@ Public Class SellingTests
         Assert.Equal(1.8, CDbl(Scalar("select t_gst from orders where t_orderID = " & orderID)), 2)
         Assert.Equal("Eftpos", Scalar("select t_paymentMethod from payments where t_orderID = " & orderID))
         Assert.Equal(19.8, CDbl(Scalar("select sum(t_paid) from payments where t_orderID = " & orderID)), 2)
+        Assert.Equal(16.0, CDbl(Scalar("select t_orderTotal from orders where t_orderID = " & raisedID)), 2)
+        Assert.Equal(16.0, CDbl(Scalar("select sum(t_paid) from payments where t_orderID = " & raisedID)), 2)
+        Assert.Contains("T_totalProperty=$16.00", raisedReceipt)
     End Sub
 
     <Fact>
