@@ -142,14 +142,12 @@ Public Class ProductDAOImpl
     ''' How many shown products carry this barcode; 0 means it is free.
     ''' </summary>
     Public Function checkBarcode(ByVal barcode As String) As Integer
-        Return getCount("Select count(*) as totalCount from products where t_show = 1 and t_barcode = @barcode", "@barcode", If(barcode, ""), "P4 ")
+        Dim DBCommand As SqlCommand = New SqlCommand("Select count(*) as totalCount from products where t_show = 1 and t_barcode = @barcode", DBConnection)
+        DBCommand.Parameters.AddWithValue("@barcode", If(barcode, ""))
+        Return getCount(DBCommand, "P4 ")
     End Function
 
-    Private Function getCount(ByVal t_query As String, ByVal parameterName As String, ByVal parameterValue As Object, ByVal errorCode As String) As Integer
-        Dim DBCommand As SqlCommand = New SqlCommand(t_query, DBConnection)
-        If parameterName <> "" Then
-            DBCommand.Parameters.AddWithValue(parameterName, parameterValue)
-        End If
+    Private Function getCount(ByVal DBCommand As SqlCommand, ByVal errorCode As String) As Integer
         Dim DBDataReader As SqlDataReader
         Dim totalCount As Integer = 0
 
@@ -267,29 +265,14 @@ Public Class ProductDAOImpl
         Dim DBCommand As SqlCommand = New SqlCommand("Select count(*) as totalCount from products where t_show = 1 and t_product = @product and isnull(t_category, '') = @category", DBConnection)
         DBCommand.Parameters.AddWithValue("@product", If(product, ""))
         DBCommand.Parameters.AddWithValue("@category", If(category, ""))
-        Dim DBDataReader As SqlDataReader
-        Dim totalCount As Integer = 0
-
-        Try
-            DBCommand.Connection.Open()
-            DBDataReader = DBCommand.ExecuteReader()
-            While DBDataReader.Read()
-                totalCount = DBDataReader("totalCount")
-            End While
-        Catch np As Exception
-            errorDAO.insertError("P8 " + np.Message)
-        Finally
-            DBCommand.Connection.Close()
-        End Try
-
-        Return totalCount
+        Return getCount(DBCommand, "P8 ")
     End Function
 
     ''' <summary>
     ''' How many products are shown (not deleted).
     ''' </summary>
     Public Function getProductCount() As Integer
-        Return getCount("Select count(*) as totalCount from products where t_show = 1", "", Nothing, "P9 ")
+        Return getCount(New SqlCommand("Select count(*) as totalCount from products where t_show = 1", DBConnection), "P9 ")
     End Function
 
     ''' <summary>
