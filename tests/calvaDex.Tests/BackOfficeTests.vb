@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports System.Drawing
 Imports System.IO
 Imports System.Reflection
@@ -26,30 +25,9 @@ Public Class BackOfficeTests
 
 #Region "Helpers"
 
-    Private Shared Function Scalar(sql As String) As Object
-        Using connection As New SqlConnection("Data Source=.\SQLEXPRESS;Initial Catalog=RenveLixCarWash;Integrated Security=True;")
-            connection.Open()
-            Using command As New SqlCommand(sql, connection)
-                Return command.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
-    Private Shared Function DefaultForm(Of T As Form)() As T
-        Dim myProject = GetType(frmNumpad).Assembly.GetType("calvaDex.My.MyProject")
-        Dim forms = myProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing)
-        Return CType(forms.GetType().GetProperty(GetType(T).Name).GetValue(forms), T)
-    End Function
-
     ''' <summary>Clicks a link as the mouse does.</summary>
     Private Shared Sub ClickLink(link As LinkLabel)
         GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
-    End Sub
-
-    ''' <summary>Clicks a button as the mouse does: focus first (homepage buttons read Focused).</summary>
-    Private Shared Sub Press(button As Button)
-        button.Focus()
-        button.PerformClick()
     End Sub
 
     ''' <summary>Answers the next MsgBox or InputBox (a form from outside the program) with answer.</summary>

@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports System.Reflection
 Imports Microsoft.Win32
 Imports calvaDex.DAO.Staff
@@ -19,15 +18,6 @@ Public Class LoginTests
 
 #Region "Helpers"
 
-    Private Shared Function Scalar(sql As String, Optional database As String = "RenveLixCarWash") As Object
-        Using connection As New SqlConnection("Data Source=.\SQLEXPRESS;Initial Catalog=" & database & ";Integrated Security=True;")
-            connection.Open()
-            Using command As New SqlCommand(sql, connection)
-                Return command.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
     Private Shared Function Count(sql As String, Optional database As String = "RenveLixCarWash") As Integer
         Return CInt(Scalar(sql, database))
     End Function
@@ -36,13 +26,6 @@ Public Class LoginTests
         Using key = Registry.LocalMachine.OpenSubKey(RegistryPath, False)
             Return If(key Is Nothing, Nothing, key.GetValue(name))
         End Using
-    End Function
-
-    ''' <summary>The program's default instance of T (My.Forms) on the calling thread.</summary>
-    Private Shared Function DefaultForm(Of T As Form)() As T
-        Dim myProject = GetType(frmNumpad).Assembly.GetType("calvaDex.My.MyProject")
-        Dim forms = myProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing)
-        Return CType(forms.GetType().GetProperty(GetType(T).Name).GetValue(forms), T)
     End Function
 
     ''' <summary>Closes the plain MsgBox reminders (printer settings) the code shows on its way.</summary>

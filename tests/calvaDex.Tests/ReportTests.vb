@@ -66,19 +66,6 @@ Public Class ReportTests
             Where(Function(r) r.t_valueProperty <> "").ToDictionary(Function(r) r.t_productProperty, Function(r) CDbl(r.t_valueProperty))
     End Function
 
-    ''' <summary>Runs action and returns what the stand-ins printed meanwhile.</summary>
-    Private Shared Function Printed(action As Action) As String
-        Dim before = Console.Out
-        Dim captured As New StringWriter
-        Console.SetOut(captured)
-        Try
-            action()
-        Finally
-            Console.SetOut(before)
-        End Try
-        Return captured.ToString()
-    End Function
-
     ''' <summary>Sells one of each product on the sale screen (frmMain's default instance) and pays in full; returns the printed receipt.</summary>
     Private Shared Function Sell(method As String, ParamArray productIDs As Integer()) As String
         frmNumpad.theStaffID = staffID

@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports System.Reflection
 Imports calvaDex.DAO.Order
 Imports calvaDex.DTO.Order
@@ -19,15 +18,6 @@ Public Class SearchTests
 
 #Region "Helpers"
 
-    Private Shared Function Scalar(sql As String) As Object
-        Using connection As New SqlConnection("Data Source=.\SQLEXPRESS;Initial Catalog=RenveLixCarWash;Integrated Security=True;")
-            connection.Open()
-            Using command As New SqlCommand(sql, connection)
-                Return command.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
     ''' <summary>A number no other test uses, for names, barcodes and card numbers.</summary>
     Private Shared Function NewTag() As Integer
         tagCounter += 1
@@ -42,17 +32,6 @@ Public Class SearchTests
     Private Shared Function NewCustomer(company As String, loyaltyID As Integer, discount As Double, account As Integer) As Integer
         Scalar("insert into customers (t_company, t_name, t_surname, t_account, t_loyaltyID, t_loyaltyDiscount, t_add1_1, t_show) values ('" & company & "', 'Jo', 'Driver', " & account & ", " & loyaltyID & ", " & discount & ", '1 Card Road', 1)")
         Return CInt(Scalar("select max(t_customerID) from customers"))
-    End Function
-
-    Private Shared Function Forms() As Object
-        Dim myProject = GetType(frmMain).Assembly.GetType("calvaDex.My.MyProject")
-        Return myProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing)
-    End Function
-
-    ''' <summary>The program's default instance of T (My.Forms) on the calling thread.</summary>
-    Private Shared Function DefaultForm(Of T As Form)() As T
-        Dim f = Forms()
-        Return CType(f.GetType().GetProperty(GetType(T).Name).GetValue(f), T)
     End Function
 
     ''' <summary>Opens the sale screen as the login does (its default instance, Load included).</summary>

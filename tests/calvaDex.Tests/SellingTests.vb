@@ -1,5 +1,3 @@
-Imports System.Data.SqlClient
-Imports System.IO
 Imports System.Reflection
 Imports calvaDex.DAO.Product
 Imports calvaDex.DAO.Quick
@@ -21,15 +19,6 @@ Public Class SellingTests
     End Sub
 
 #Region "Helpers"
-
-    Private Shared Function Scalar(sql As String) As Object
-        Using connection As New SqlConnection("Data Source=.\SQLEXPRESS;Initial Catalog=RenveLixCarWash;Integrated Security=True;")
-            connection.Open()
-            Using command As New SqlCommand(sql, connection)
-                Return command.ExecuteScalar()
-            End Using
-        End Using
-    End Function
 
     Private Shared Function LastOrderID() As Integer
         Return CInt(Scalar("select isnull(max(t_orderID), 0) from orders"))
@@ -65,19 +54,11 @@ Public Class SellingTests
         frmNumpad.theStaffID = 1000
         frmNumpad.theStaffName = "Tester"
         Common.Constants.isAdmin = 1
-        Dim myProject = GetType(frmNumpad).Assembly.GetType("calvaDex.My.MyProject")
-        Dim forms = myProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        Dim main = CType(forms.GetType().GetProperty("frmMain").GetValue(forms), frmMain)
+        Dim main = DefaultForm(Of frmMain)()
         main.Show()
         Application.DoEvents()
         Return main
     End Function
-
-    ''' <summary>Clicks a button as the mouse does: focus first (product buttons read Focused).</summary>
-    Private Shared Sub Press(button As Button)
-        button.Focus()
-        button.PerformClick()
-    End Sub
 
     ''' <summary>Keys an amount on frmMain's numpad.</summary>
     Private Shared Sub Key(main As frmMain, amount As String)
@@ -102,19 +83,6 @@ Public Class SellingTests
             GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellMouseEventArgs(column, row, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))})
         End If
     End Sub
-
-    ''' <summary>Runs action and returns what the Crystal stand-in printed meanwhile.</summary>
-    Private Shared Function Printed(action As Action) As String
-        Dim before = Console.Out
-        Dim captured As New StringWriter
-        Console.SetOut(captured)
-        Try
-            action()
-        Finally
-            Console.SetOut(before)
-        End Try
-        Return captured.ToString()
-    End Function
 
 #End Region
 

@@ -1,3 +1,6 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Reflection
 Imports System.Threading
 
 ''' <summary>Runs the program's forms from a test as a user would: on a thread of their own, with
@@ -20,6 +23,41 @@ Public Module UI
         If Not worker.Join(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("A dialog was left open.")
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
+
+    ''' <summary>The program's default instance of T (My.Forms) on the calling thread.</summary>
+    Public Function DefaultForm(Of T As Form)() As T
+        Dim myProject = GetType(frmNumpad).Assembly.GetType("calvaDex.My.MyProject")
+        Dim forms = myProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing)
+        Return CType(forms.GetType().GetProperty(GetType(T).Name).GetValue(forms), T)
+    End Function
+
+    ''' <summary>Clicks a button as the mouse does: focus first (product and homepage buttons read Focused).</summary>
+    Public Sub Press(button As Button)
+        button.Focus()
+        button.PerformClick()
+    End Sub
+
+    ''' <summary>Runs action and returns what the stand-ins printed meanwhile.</summary>
+    Public Function Printed(action As Action) As String
+        Dim before = Console.Out
+        Dim captured As New StringWriter
+        Console.SetOut(captured)
+        Try
+            action()
+        Finally
+            Console.SetOut(before)
+        End Try
+        Return captured.ToString()
+    End Function
+
+    Public Function Scalar(sql As String, Optional database As String = "RenveLixCarWash") As Object
+        Using connection As New SqlConnection("Data Source=.\SQLEXPRESS;Initial Catalog=" & database & ";Integrated Security=True;")
+            connection.Open()
+            Using command As New SqlCommand(sql, connection)
+                Return command.ExecuteScalar()
+            End Using
+        End Using
+    End Function
 
     ''' <summary>Calls answer with the next form of type T that is shown, from within the message
     ''' loop of whatever dialog is open then.</summary>
