@@ -44,7 +44,8 @@ Namespace DAO.Order
             Dim sqlCommand As New SqlCommand
             ' t_datePaid comes from the database server's clock, not the terminal's. paidBy is
             ' whichever staff ID frmNumpad holds at the moment of the call.
-            sqlCommand.CommandText = "insert into [payments] ([t_orderID], [t_paid], [t_datePaid], [t_paymentMethod], cashDrawer, paidBy) values (" & payment.t_orderIDProperty & "," & payment.paidProperty & ", {fn now()}, @t_paymentMethod, @cashDrawer, " & frmNumpad.theStaffID & ")"
+            sqlCommand.CommandText = "insert into [payments] ([t_orderID], [t_paid], [t_datePaid], [t_paymentMethod], cashDrawer, paidBy) values (" & payment.t_orderIDProperty & ",@t_paid, {fn now()}, @t_paymentMethod, @cashDrawer, " & frmNumpad.theStaffID & ")"
+            sqlCommand.Parameters.AddWithValue("@t_paid", payment.paidProperty)
             sqlCommand.Parameters.AddWithValue("@t_paymentMethod", If(payment.t_paymentMethodProperty, ""))
             sqlCommand.Parameters.AddWithValue("@cashDrawer", theDrawer)
             sqlCommand.Connection = DBConnection
@@ -90,7 +91,7 @@ Namespace DAO.Order
             ' The insert and scope_identity() run in one batch, so the ID returned is the row
             ' created by this insert, not one made by a trigger. t_deliveredTo2 and t_deliveredTo3
             ' are always written as empty strings. The method returns 0 when the insert fails.
-            Dim sqlText As String = "insert into [orders] (t_customer, t_staff, t_staffString, t_soldTo1, t_soldTo2, t_soldTo3, t_deliveredTo1, t_deliveredTo2, t_deliveredTo3, t_orderNotes, t_gst, t_discount, t_orderTotal, t_date, t_given, t_change, t_customerID, numberOfPeople) values (@t_customer," & order.t_staffProperty & ",@t_staffString,@t_soldTo1,@t_soldTo2,@t_soldTo3,@t_deliveredTo1,'','',@t_orderNotes," & order.t_gstProperty & "," & order.t_discountProperty & "," & order.t_orderTotalProperty & ", {fn now()}," & order.t_givenProperty & "," & order.t_changeProperty & "," & order.t_customerIDProperty & "," & order.NumberOfPeopleProperty & "); select scope_identity() as t_orderID;"
+            Dim sqlText As String = "insert into [orders] (t_customer, t_staff, t_staffString, t_soldTo1, t_soldTo2, t_soldTo3, t_deliveredTo1, t_deliveredTo2, t_deliveredTo3, t_orderNotes, t_gst, t_discount, t_orderTotal, t_date, t_given, t_change, t_customerID, numberOfPeople) values (@t_customer," & order.t_staffProperty & ",@t_staffString,@t_soldTo1,@t_soldTo2,@t_soldTo3,@t_deliveredTo1,'','',@t_orderNotes,@t_gst,@t_discount,@t_orderTotal, {fn now()},@t_given,@t_change," & order.t_customerIDProperty & "," & order.NumberOfPeopleProperty & "); select scope_identity() as t_orderID;"
             Dim sqlCommand As New SqlCommand(sqlText, DBConnection)
             sqlCommand.Parameters.AddWithValue("@t_customer", If(order.t_customerProperty, ""))
             sqlCommand.Parameters.AddWithValue("@t_staffString", If(order.t_staffStringProperty, ""))
@@ -99,6 +100,11 @@ Namespace DAO.Order
             sqlCommand.Parameters.AddWithValue("@t_soldTo3", If(order.t_soldTo3Property, ""))
             sqlCommand.Parameters.AddWithValue("@t_deliveredTo1", If(order.t_deliveredTo1Property, ""))
             sqlCommand.Parameters.AddWithValue("@t_orderNotes", If(order.t_orderNotesProperty, ""))
+            sqlCommand.Parameters.AddWithValue("@t_gst", order.t_gstProperty)
+            sqlCommand.Parameters.AddWithValue("@t_discount", order.t_discountProperty)
+            sqlCommand.Parameters.AddWithValue("@t_orderTotal", order.t_orderTotalProperty)
+            sqlCommand.Parameters.AddWithValue("@t_given", order.t_givenProperty)
+            sqlCommand.Parameters.AddWithValue("@t_change", order.t_changeProperty)
             Dim dataReader As SqlDataReader
             Dim orderID As Integer = 0
             Try
@@ -123,14 +129,19 @@ Namespace DAO.Order
             Dim affectedRows As Integer
             Dim sqlText As String = ""
             For counter As Integer = 0 To orderItems.Count - 1
-                ' Each row gets its own @t_dscaN parameter, where N is the item's index. The
-                ' second loop must add the parameters with the same count and numbering.
-                sqlText += "insert into [orderItems] (t_orderID, t_productID, t_dsca, t_qana, t_amta, t_copr, t_tax) values (" & orderItems(counter).t_orderIDProperty & "," & orderItems(counter).t_productIDProperty & ",@t_dsca" & counter & "," & orderItems(counter).t_qanaProperty & "," & orderItems(counter).t_amtaProperty & "," & orderItems(counter).t_coprProperty & "," & orderItems(counter).t_taxProperty & "); "
+                ' Each row gets its own @t_dscaN, @t_qanaN, @t_amtaN, @t_coprN and @t_taxN parameters,
+                ' where N is the item's index. The second loop must add the parameters with the same
+                ' count and numbering.
+                sqlText += "insert into [orderItems] (t_orderID, t_productID, t_dsca, t_qana, t_amta, t_copr, t_tax) values (" & orderItems(counter).t_orderIDProperty & "," & orderItems(counter).t_productIDProperty & ",@t_dsca" & counter & ",@t_qana" & counter & ",@t_amta" & counter & ",@t_copr" & counter & ",@t_tax" & counter & "); "
             Next
             Dim sqlCommand As New SqlCommand
             sqlCommand.CommandText = sqlText
             For counter As Integer = 0 To orderItems.Count - 1
                 sqlCommand.Parameters.AddWithValue("@t_dsca" & counter, If(orderItems(counter).t_dscaProperty, ""))
+                sqlCommand.Parameters.AddWithValue("@t_qana" & counter, orderItems(counter).t_qanaProperty)
+                sqlCommand.Parameters.AddWithValue("@t_amta" & counter, orderItems(counter).t_amtaProperty)
+                sqlCommand.Parameters.AddWithValue("@t_copr" & counter, orderItems(counter).t_coprProperty)
+                sqlCommand.Parameters.AddWithValue("@t_tax" & counter, orderItems(counter).t_taxProperty)
             Next
             sqlCommand.Connection = DBConnection
             Try
@@ -154,12 +165,16 @@ Namespace DAO.Order
             Dim affectedRows As Integer
             Dim sqlText As String = ""
             For counter As Integer = 0 To orderItems.Count - 1
-                sqlText += "insert into [orderItemsTemp] (t_orderID, t_productID, t_dsca, t_qana, t_amta, t_copr, t_tax) values (" & orderItems(counter).t_orderIDProperty & "," & orderItems(counter).t_productIDProperty & ",@t_dsca" & counter & "," & orderItems(counter).t_qanaProperty & "," & orderItems(counter).t_amtaProperty & "," & orderItems(counter).t_coprProperty & "," & orderItems(counter).t_taxProperty & "); "
+                sqlText += "insert into [orderItemsTemp] (t_orderID, t_productID, t_dsca, t_qana, t_amta, t_copr, t_tax) values (" & orderItems(counter).t_orderIDProperty & "," & orderItems(counter).t_productIDProperty & ",@t_dsca" & counter & ",@t_qana" & counter & ",@t_amta" & counter & ",@t_copr" & counter & ",@t_tax" & counter & "); "
             Next
             Dim sqlCommand As New SqlCommand
             sqlCommand.CommandText = sqlText
             For counter As Integer = 0 To orderItems.Count - 1
                 sqlCommand.Parameters.AddWithValue("@t_dsca" & counter, If(orderItems(counter).t_dscaProperty, ""))
+                sqlCommand.Parameters.AddWithValue("@t_qana" & counter, orderItems(counter).t_qanaProperty)
+                sqlCommand.Parameters.AddWithValue("@t_amta" & counter, orderItems(counter).t_amtaProperty)
+                sqlCommand.Parameters.AddWithValue("@t_copr" & counter, orderItems(counter).t_coprProperty)
+                sqlCommand.Parameters.AddWithValue("@t_tax" & counter, orderItems(counter).t_taxProperty)
             Next
             sqlCommand.Connection = DBConnection
             Try
@@ -651,9 +666,9 @@ Namespace DAO.Order
         End Function
 
         Public Function getTotalDiscount(fromDate As String, toDate As String) As Double Implements orderDAO.getTotalDiscount
-            ' The bounds are built by appending times of day to the date strings, and SQL Server
-            ' parses the result. Deleted orders are excluded.
-            Dim sqlText As String = "SELECT isnull(sum(t_discount), 0) as totalDiscount FROM orders where t_show = 1 and t_date between @fromDate + ' 0:0:1 AM' and @toDate + ' 11:59:59 PM'"
+            ' The bounds run from the start of fromDate to the end of toDate, and SQL Server
+            ' parses the date strings. Deleted orders are excluded.
+            Dim sqlText As String = "SELECT isnull(sum(t_discount), 0) as totalDiscount FROM orders where t_show = 1 and t_date >= @fromDate and t_date < dateadd(day, 1, @toDate)"
             Dim sqlCommand As New SqlCommand(sqlText, DBConnection)
             sqlCommand.Parameters.AddWithValue("@fromDate", If(fromDate, ""))
             sqlCommand.Parameters.AddWithValue("@toDate", If(toDate, ""))
@@ -759,7 +774,7 @@ Namespace DAO.Order
             Dim sqlText As String = ""
             ' timeDifference is DATEDIFF in minutes against the server clock. DATEDIFF counts
             ' minute boundaries crossed, so 10:59:59 to 11:00:01 gives 1.
-            sqlText = "Select DATEDIFF(minute, XX.t_date ,{fn NOW()}) as timeDifference, YY.tableName from"
+            sqlText = "Select DATEDIFF(minute, XX.t_date ,{fn NOW()}) as timeDifference, YY.tableName, YY.t_orderID from"
             sqlText += vbCrLf & "(select t_date, t_orderID from orders where t_show = 1) XX,"
             ' An order counts as open only when more than 0.5 is still owed after non-Account
             ' payments, so one short by 0.50 or less is left out. Orders are grouped by their
@@ -779,7 +794,7 @@ Namespace DAO.Order
                     Dim currentOpenOrder As New openOrders
                     currentOpenOrder.TableNameProperty = dataReader.Item("tableName")
                     currentOpenOrder.MinuteDifferenceProperty = dataReader.Item("timeDifference")
-                    currentOpenOrder.OrderIDProperty = CInt(dataReader.Item("timeDifference"))
+                    currentOpenOrder.OrderIDProperty = CInt(dataReader.Item("t_orderID"))
                     listOfOpenOrders.Add(currentOpenOrder)
                 End While
             Catch ex As Exception
@@ -994,16 +1009,14 @@ Namespace DAO.Order
 
         Public Function updateItemFromOrder(orderID As Integer, t_dsca As String, t_amta As Double, t_tax As Double, t_amtaIncGst As Double, t_qty As Integer, t_oldAmount As Double, t_amtaNEW As Double) As Integer Implements orderDAO.updateItemFromOrder
             Dim affectedRows As Integer
-            ' Keeps the old amount up to and including its decimal point as a LIKE pattern. For
-            ' example, 12.5 gives "12.", which matches any t_amta containing "12.", such as 12.5,
-            ' 12.50 or 112.5. A whole number such as 12 has no ".", so IndexOf returns -1 and the
-            ' prefix is empty. The pattern then matches every amount, and t_dsca alone picks the
-            ' row.
-            Dim newtAmta As String = t_oldAmount.ToString().Substring(0, t_oldAmount.ToString.IndexOf(".") + 1)
+            ' Keeps the whole-number part of the old amount, and a row matches when its t_amta
+            ' has the same whole-number part. For example, 12.5 matches 12.5, 12.50 or 12.99 but
+            ' not 112.5, and a whole number such as 12 matches amounts from 12 up to 13.
+            Dim newtAmta As String = Math.Truncate(t_oldAmount).ToString()
             ' top (1) changes a single row even when several lines share the description and
             ' amount. The statement does not say which of them SQL Server picks.
             Dim sqlCommand As New SqlCommand With {
-                .CommandText = "update top (1) orderItems set t_qana = " & t_qty & ", t_amta = " & t_amtaNEW & " where t_orderID = " & orderID & " and t_dsca = @t_dsca and t_amta like '%" & newtAmta & "%'",
+                .CommandText = "update top (1) orderItems set t_qana = " & t_qty & ", t_amta = " & t_amtaNEW & " where t_orderID = " & orderID & " and t_dsca = @t_dsca and round(t_amta, 0, 1) = " & newtAmta & "",
                 .Connection = DBConnection
             }
             sqlCommand.Parameters.AddWithValue("@t_dsca", If(t_dsca, ""))
@@ -1037,11 +1050,11 @@ Namespace DAO.Order
                 .Connection = DBConnection
             }
             With sqlCommand
-                ' This second statement lowers every payment row of the order by the same amount.
-                ' With two payment rows and t_amtaIncGst of 22, the paid sum drops by 44. Both
+                ' This second statement lowers only the order's latest payment row, so with
+                ' t_amtaIncGst of 22 the paid sum drops by 22. Both
                 ' statements run as one batch, and the returned count adds the rows changed by
                 ' both.
-                .CommandText += vbCrLf & "update payments set [t_paid] = [t_paid] - " & t_amtaIncGst & " where [t_orderID] = " & orderID & ""
+                .CommandText += vbCrLf & "update payments set [t_paid] = [t_paid] - " & t_amtaIncGst & " where [ID] = (select max([ID]) from payments where [t_orderID] = " & orderID & ")"
             End With
             Try
                 DBConnection.Open()
