@@ -206,11 +206,11 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub SalesReports_WithNoSalesInTheRange_ShowOneEmptyRow()
+    Public Sub SalesReports_WithNoSalesInTheRange_ShowOneNoDataRow()
         For Each groupBy In {"Product", "Staff", "Payment Type"}
             Dim grid = SalesReport(groupBy, New Date(2001, 1, 1))
             Assert.Equal(1, grid.Rows.Count)
-            Assert.Equal("", CStr(grid.Rows(0).Cells("t_productProperty").Value))
+            Assert.Equal("No data within selection, try a different time frame?", CStr(grid.Rows(0).Cells("t_productProperty").Value))
         Next
     End Sub
 

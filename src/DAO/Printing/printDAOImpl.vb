@@ -254,10 +254,9 @@ Public Class printDAOImpl
         qs &= " (Select t_productID, isnull(t_stock, 0) as t_stock, isnull(t_notify, 0) as t_notify, isnull(t_ignoreStock, 0) as t_ignoreStock from products) E"
         qs &= " on A.t_productID = E.t_productID"
         qs &= " left join"
-        ' The day range runs from 00:00:01 on fromDate to 23:59:59 on toDate, so an order stamped
-        ' exactly at midnight falls outside. fromDate and toDate must be date-only text that SQL
-        ' Server can parse once the time is appended.
-        qs &= " (Select distinct t_productID from orderItems where t_orderID in (SELECT t_orderID FROM orders where t_show = 1 and t_date between @fromDate + ' 0:0:1 AM' and @toDate + ' 11:59:59 PM')) G"
+        ' The day range runs from the start of fromDate to the end of toDate. fromDate and toDate
+        ' must be date-only text that SQL Server can parse.
+        qs &= " (Select distinct t_productID from orderItems where t_orderID in (SELECT t_orderID FROM orders where t_show = 1 and t_date >= @fromDate and t_date < dateadd(day, 1, @toDate))) G"
         qs &= " on A.t_productID = G.t_productID order by t_average desc"
         Dim c As SqlCommand = New SqlCommand(qs, DBConnection)
         c.Parameters.AddWithValue("@fromDate", fromDate)
@@ -331,12 +330,12 @@ Public Class printDAOImpl
             ' Per product, with t_tax read as a percentage. Example: t_amta 100, t_tax 10, t_qana
             ' 4, t_copr 15 gives value 110, profit 100 - 4*15 = 40, and GST 100/10 = 10. NULLIF
             ' turns a zero tax into NULL, which SUM skips, so untaxed lines add no GST.
-            qs = "Select C.t_product, C.t_line1,B.* from (Select t_productID, isnull(SUM(t_qana),0) as totalQty, isnull(SUM((t_amta) + ((t_tax * t_amta)/100)),0) as totalValue, isnull(SUM(t_amta-((t_qana*t_copr))),0) as totalProfit, isnull(SUM(t_amta/NULLIF(t_tax, 0)),0) as totalGST From orderItems where t_orderID in (SELECT t_orderID FROM orders where t_show = 1 and t_date between @fromDate + ' 0:0:1 AM' and @toDate + ' 11:59:59 PM') Group by t_productID) B, (SELECT [t_productID],[t_product], t_line1 FROM [products]) C where  B.t_productID = C.t_productID"
+            qs = "Select C.t_product, C.t_line1,B.* from (Select t_productID, isnull(SUM(t_qana),0) as totalQty, isnull(SUM((t_amta) + ((t_tax * t_amta)/100)),0) as totalValue, isnull(SUM(t_amta-((t_qana*t_copr))),0) as totalProfit, isnull(SUM(t_amta/NULLIF(t_tax, 0)),0) as totalGST From orderItems where t_orderID in (SELECT t_orderID FROM orders where t_show = 1 and t_date >= @fromDate and t_date < dateadd(day, 1, @toDate)) Group by t_productID) B, (SELECT [t_productID],[t_product], t_line1 FROM [products]) C where  B.t_productID = C.t_productID"
         Else
             If t_option = 1 Then
                 ' Items are summed per order first, then joined to the visible orders in range and
                 ' regrouped by t_staffString. Staff with identical strings merge into one row.
-                qs = "Select B.t_staffString, Sum(A.totalQty) as totalQty, Sum(A.totalValue) as totalValue, Sum(A.totalProfit) as totalProfit, Sum(A.totalGST) as totalGST From (Select t_orderID, isnull(SUM(t_qana),0) as totalQty, isnull(SUM((t_amta) + ((t_tax * t_amta)/100)),0) as totalValue, isnull(SUM(t_amta-((t_qana*t_copr))),0) as totalProfit, isnull(SUM(t_amta/NULLIF(t_tax, 0)),0) as totalGST from orderItems group by t_orderID) A, (Select t_orderID, t_staffString from orders where t_show = 1 and t_date between @fromDate + ' 0:0:1 AM' and @toDate + ' 11:59:59 PM') B where A.t_orderID = B.t_orderID Group by B.t_staffString"
+                qs = "Select B.t_staffString, Sum(A.totalQty) as totalQty, Sum(A.totalValue) as totalValue, Sum(A.totalProfit) as totalProfit, Sum(A.totalGST) as totalGST From (Select t_orderID, isnull(SUM(t_qana),0) as totalQty, isnull(SUM((t_amta) + ((t_tax * t_amta)/100)),0) as totalValue, isnull(SUM(t_amta-((t_qana*t_copr))),0) as totalProfit, isnull(SUM(t_amta/NULLIF(t_tax, 0)),0) as totalGST from orderItems group by t_orderID) A, (Select t_orderID, t_staffString from orders where t_show = 1 and t_date >= @fromDate and t_date < dateadd(day, 1, @toDate)) B where A.t_orderID = B.t_orderID Group by B.t_staffString"
             End If
         End If
         Dim b As SqlCommand = New SqlCommand(qs, DBConnection)
@@ -416,7 +415,6 @@ Public Class printDAOImpl
                 printSalesReportDTO.CreatedByProperty = frmNumpad.theStaffName
                 printSalesReportDTO.t_productProperty = "No data within selection, try a different time frame?"
                 printSalesReportDTO.t_gstProperty = ""
-                printSalesReportDTO.t_productProperty = ""
                 printSalesReportDTO.t_profitProperty = ""
                 printSalesReportDTO.t_quantityProperty = ""
                 printSalesReportDTO.t_valueProperty = ""
@@ -435,8 +433,8 @@ Public Class printDAOImpl
         ' looks only at orders dated in the same range, so a payment in range for a hidden order
         ' dated outside it is still counted.
         qs = "Select [t_paymentMethod], sum([t_paid]) as totalPaid FROM [payments] where t_paymentMethod <> 'Account' and t_datePaid " & _
-            "between @fromDate + ' 0:0:1 AM' and @toDate + ' 11:59:59 PM' and t_orderID not in " & _
-            "(SELECT t_orderID FROM orders where t_show <> 1 and t_date between @fromDate + ' 0:0:1 AM' and @toDate + ' 11:59:59 PM') group by [t_paymentMethod]"
+            ">= @fromDate and t_datePaid < dateadd(day, 1, @toDate) and t_orderID not in " & _
+            "(SELECT t_orderID FROM orders where t_show <> 1 and t_date >= @fromDate and t_date < dateadd(day, 1, @toDate)) group by [t_paymentMethod]"
         Dim b As SqlCommand = New SqlCommand(qs, DBConnection)
         b.Parameters.AddWithValue("@fromDate", fromDate)
         b.Parameters.AddWithValue("@toDate", toDate)
@@ -492,7 +490,6 @@ Public Class printDAOImpl
                 printPaymentTypeReportDTO.t_phoneProperty = Constants.invoiceDTO.t_phoneProperty
                 printPaymentTypeReportDTO.CreatedByProperty = frmNumpad.theStaffName
                 printPaymentTypeReportDTO.t_productProperty = "No data within selection, try a different time frame?"
-                printPaymentTypeReportDTO.t_productProperty = ""
                 printPaymentTypeReportDTO.t_valueProperty = ""
                 objPrintPaymentType.Add(printPaymentTypeReportDTO)
             End If
@@ -507,7 +504,7 @@ Public Class printDAOImpl
         ' For each visible order in the range, this is the order total minus its non-Account
         ' payments. An overpaid order gives a negative remainder and lowers the sum.
         Dim qs As String = "Select (C.t_orderTotal - (Select isnull(sum(t_paid), 0) as totalPaid from payments where t_paymentMethod <> 'Account' and t_orderID = A.t_orderID)) as totalRemaining from " _
-        & "(SELECT * FROM orders where t_show = 1 and t_date between @fromDate + ' 0:0:1 AM' and @toDate + ' 11:59:59 PM') A, (Select t_orderID, t_orderTotal from orders) C where A.t_orderID = C.t_orderID"
+        & "(SELECT * FROM orders where t_show = 1 and t_date >= @fromDate and t_date < dateadd(day, 1, @toDate)) A, (Select t_orderID, t_orderTotal from orders) C where A.t_orderID = C.t_orderID"
         Dim b As SqlCommand = New SqlCommand(qs, DBConnection1)
         b.Parameters.AddWithValue("@fromDate", fromDate)
         b.Parameters.AddWithValue("@toDate", toDate)
