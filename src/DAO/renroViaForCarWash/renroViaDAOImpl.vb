@@ -21,6 +21,11 @@ Public Class renroViaDAOImpl
     ''' </summary>
     Private DBConnectionError As SqlConnection
 
+    ''' <summary>
+    ''' Highest errors ID returned by the last syncGetErrors call. updateErrors marks only rows up
+    ''' to this ID.
+    ''' </summary>
+    Private Shared lastReadErrorID As Long = 0
 
     Public Sub New()
         Dim x As Constants = New Constants()
@@ -293,16 +298,19 @@ Public Class renroViaDAOImpl
     End Function
 
     Public Function syncGetErrors() As List(Of String) Implements renroViaDAO.syncGetErrors
-        Dim DBCommand As SqlCommand = New SqlCommand("select t_error from errors where isAdded = 0", DBConnection)
+        Dim DBCommand As SqlCommand = New SqlCommand("select ID, t_error from errors where isAdded = 0", DBConnection)
         Dim DBDataReader As SqlDataReader
         Dim errors As List(Of String) = New List(Of String)
+        Dim maxReadID As Long = 0
 
         Try
             DBCommand.Connection.Open()
             DBDataReader = DBCommand.ExecuteReader()
             While DBDataReader.Read()
                 errors.Add(DBDataReader("t_error"))
+                maxReadID = Math.Max(maxReadID, Convert.ToInt64(DBDataReader("ID")))
             End While
+            lastReadErrorID = maxReadID
         Catch np As Exception
             Dim errorDAO As New renroViaDAOImpl()
             errorDAO.insertError("D10 " + np.Message)
@@ -316,9 +324,10 @@ Public Class renroViaDAOImpl
     Public Function updateErrors() As Integer Implements renroViaDAO.updateErrors
         Dim anyChange As Integer
         Dim DBCommand As SqlCommand = New SqlCommand()
-        ' Marks every row, including rows logged after syncGetErrors ran. Errors inserted between
-        ' the two calls are flagged without having been read.
-        DBCommand.CommandText = "update errors set [isAdded] = 1"
+        ' Marks only rows up to the highest ID read by syncGetErrors. Errors inserted between
+        ' the two calls stay unmarked for the next sync.
+        DBCommand.CommandText = "update errors set [isAdded] = 1 where isAdded = 0 and ID <= @lastID"
+        DBCommand.Parameters.AddWithValue("@lastID", lastReadErrorID)
         DBCommand.Connection = DBConnection
 
         Try
@@ -404,7 +413,9 @@ Public Class renroViaDAOImpl
 
         ' This read is outside the Try. If the registry key is missing, OpenSubKey returns Nothing
         ' and the exception goes to the caller.
-        cdYN = Registry.LocalMachine.OpenSubKey("Software\POS C.", True).GetValue("cashDrawer")
+        RegKey = Registry.LocalMachine.OpenSubKey("Software\POS C.", True)
+        cdYN = RegKey.GetValue("cashDrawer")
+        RegKey.Close()
         If cdYN Is Nothing = True Then
             newReg = "NO"
         End If
