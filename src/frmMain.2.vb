@@ -204,7 +204,7 @@ Partial Public Class frmMain
                 populateDatagridBG()
 
             Else
-                frmError.lblError.Text = "The Product ID you have entered (" & t_cartDTO.t_productIDProperty & ")" & vbNewLine & " doesn't exist in the database!"
+                frmError.lblError.Text = "The Product ID you have entered (" & productID & ")" & vbNewLine & " doesn't exist in the database!"
                 frmError.btnCancel.Visible = False
                 frmError.ShowDialog()
 

@@ -383,7 +383,7 @@ Public Class SellingTests
                    main.Dispose()
                End Sub)
         Assert.Equal(2, boxes.Count)
-        Assert.Contains("doesn't exist in the database!", boxes(0))
+        Assert.Contains("(999999)" & vbNewLine & " doesn't exist in the database!", boxes(0))
         Assert.StartsWith("True You are about to add: 1 (Last Tin).", boxes(1))
     End Sub
 
