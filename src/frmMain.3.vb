@@ -60,6 +60,7 @@ Partial Public Class frmMain
                     cartDTOTemp2.t_productIDProperty = cartDTO(i).t_productIDProperty
                     cartDTOTemp2.t_productProperty = cartDTO(i).t_productProperty
                     cartDTOTemp2.t_pictureProperty = cartDTO(i).t_pictureProperty
+                    cartDTOTemp2.t_categoryProperty = cartDTO(i).t_categoryProperty
 
                     cartDTOTemp2.t_qtyStringProperty = cartDTO(i).t_qtyProperty
                     cartDTOTemp2.t_sellingPriceStringProperty = String.Format("{0:C}", cartDTO(i).t_sellingPriceProperty)
@@ -341,7 +342,6 @@ Partial Public Class frmMain
             Else
                 order.t_soldTo1Property = customerActualName
             End If
-            order.t_soldTo1Property = customerName
 
             order.t_soldTo2Property = postalAdd2
             order.t_soldTo3Property = postalAdd3
@@ -364,6 +364,7 @@ Partial Public Class frmMain
             ' stock and startNewOrder, so the cart is kept.
             If orderID = 0 Then
                 MsgBox("CRITICAL ERROR. Order was partially entered (1)")
+                orderDiscountExtra = orderDiscountExtra + loyaltyDiscount
                 Exit Sub
             End If
 
@@ -407,6 +408,7 @@ Partial Public Class frmMain
             ' On failure the payments and stock are never written and the cart is kept.
             If result2 = 0 Then
                 MsgBox("CRITICAL ERROR. Order was partially entered (2)")
+                orderDiscountExtra = orderDiscountExtra + loyaltyDiscount
                 Exit Sub
             End If
             '------------------------------------
@@ -420,7 +422,7 @@ Partial Public Class frmMain
                 ' Cash is recorded net of change, so txtChange.Text must convert to a number. For
                 ' example, 50 tendered with 7.50 change records 42.50.
                 payment.paidProperty = totalCash - txtChange.Text
-                result2 = orderDAO.addPayment(payment)
+                If orderDAO.addPayment(payment) = 0 Then result2 = 0
             End If
 
             If totalEftpos <> 0 Then
@@ -435,7 +437,7 @@ Partial Public Class frmMain
                 Else
                     payment.paidProperty = totalEftpos
                 End If
-                result2 = orderDAO.addPayment(payment)
+                If orderDAO.addPayment(payment) = 0 Then result2 = 0
             End If
 
             ' The account payment depends on the button pressed, not on totalAccount being
@@ -446,10 +448,10 @@ Partial Public Class frmMain
                 payment.t_datePaidProperty = Now()
                 payment.t_paymentMethodProperty = "Account"
                 payment.paidProperty = totalAccount
-                result2 = orderDAO.addPayment(payment)
+                If orderDAO.addPayment(payment) = 0 Then result2 = 0
             End If
 
-            ' result2 holds only the result of the last addPayment call made.
+            ' result2 is 0 when any addPayment call made has failed.
             If result2 = 0 Then
                 MsgBox("CRITICAL ERROR. Order was successfully processed, but there was a problem adding payment. (3)")
             End If
@@ -458,6 +460,7 @@ Partial Public Class frmMain
             'Update Stock (only if t_ignoreStock = 0)
             '------------------------------------
             cal_procName = ""
+            result2 = 1
             For i = 0 To cartDTO.Count - 1
                 If cartDTO(i).t_ignoreStockProperty = 0 Then
                     If cartDTO(i).t_productProperty <> "******************************" And cartDTO(i).t_productProperty <> "****** Hold Beverages ******" And cartDTO(i).t_productProperty <> "****** Hold Kitchen ******" And cartDTO(i).t_productProperty <> "**** Ignore Beverages ****" And cartDTO(i).t_productProperty <> "**** Ignore Kitchen ****" And cartDTO(i).t_productProperty <> "****** Hurry Please ******" Then

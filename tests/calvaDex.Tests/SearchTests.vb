@@ -267,6 +267,7 @@ Public Class SearchTests
                    Dim main = OpenMain()
                    main.selectCustomer(CStr(card))
                    Dim paidID = PayLater(main, productID)
+                   Assert.Equal("Jo Driver", Scalar("select t_soldTo1 from orders where t_orderID = " & paidID))
                    Call New orderDAOImpl().addPayment(New paymentDTO With {.t_orderIDProperty = paidID, .paidProperty = 30, .t_paymentMethodProperty = "Eftpos"})
                    main.selectCustomer(CStr(card))
                    PayLater(main, productID)
