@@ -421,7 +421,7 @@ Public Class frmMaintainCustomers
 
                     Try
                         ' Empty text is stored as 0. Other text is converted implicitly, and a
-                        ' failed conversion ends this block without stopping the save.
+                        ' failed conversion is reported and stops the save.
                         If t_loyaltyDiscount.Text = "" Then
                             onecustomer.t_loyaltyDiscountProperty = 0
                         Else
@@ -434,6 +434,12 @@ Public Class frmMaintainCustomers
                             onecustomer.t_loyaltyIDProperty = t_loyaltyID.Text
                         End If
                     Catch ex As Exception
+                        frmError.btnCancel.Visible = False
+                        frmError.lblError.Text = "Please enter numbers for the Loyalty ID and Loyalty Discount!"
+                        frmError.ShowDialog()
+                        lblStatus.Text = "ERROR!!"
+                        lblStatus.Visible = True
+                        Exit Sub
                     End Try
 
                     If t_account.Checked = True Then
@@ -493,9 +499,13 @@ Public Class frmMaintainCustomers
                     lblStatus.Visible = True
                 End If
             Catch ex3 As Exception
-                ' Exceptions from the save are written to the error log rather than shown, so the
-                ' status label may keep its earlier text.
+                ' Exceptions from the save are written to the error log and reported to the user.
                 renroViaDAO.insertError("G3 " & ex3.Message)
+                frmError.btnCancel.Visible = False
+                frmError.lblError.Text = "An error has occured while trying to save your customer"
+                frmError.ShowDialog()
+                lblStatus.Text = "ERROR!!"
+                lblStatus.Visible = True
             End Try
         End If
     End Sub
