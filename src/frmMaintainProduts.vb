@@ -1470,7 +1470,7 @@ Public Class frmMaintainProduts
 
     ''' <summary>
     ''' Validates the screen, then inserts when ProductID is 0 and updates otherwise. On success it
-    ''' refreshes the main product list. Exceptions are logged, not shown.
+    ''' refreshes the main product list. Exceptions are logged and shown in the status label.
     ''' </summary>
     Public Sub saveProduct()
         Dim _
@@ -1758,8 +1758,13 @@ Public Class frmMaintainProduts
             ex _
             As _
                 Exception
-            ' Any exception is logged with the prefix "G3 " and no message is shown. The status
-            ' label stays hidden.
+            ' Any exception shows the error status and is logged with the prefix "G3 ".
+            lblStatus.Text _
+                = _
+                "ERROR!!"
+            lblStatus.Visible _
+                = _
+                True
             renroViaDAO. _
                 insertError("G3 " & _
                             ex. _
@@ -1992,6 +1997,8 @@ Public Class frmMaintainProduts
                                  Height _
                              + _
                              1))
+                g.Dispose()
+                bitmap.Dispose()
 
                 t_picture.Image = _
                     converted
@@ -2007,6 +2014,8 @@ Public Class frmMaintainProduts
         End If
     End Sub
 
+    Private Shared ReadOnly randomGenerator As New Random()
+
     'Function to generate random number
     Function RandomNumber(MaxNumber _
                           As Integer, _
@@ -2015,13 +2024,6 @@ Public Class frmMaintainProduts
                           As Integer _
                           = 0) As _
         Integer
-        ' A new generator is seeded from the current millisecond on every call.
-        Dim _
-            rnd _
-            As _
-            New _
-            Random(System.DateTime. _
-                       Now.Millisecond)
         Dim _
             numTemp As _
             Integer
@@ -2040,7 +2042,8 @@ Public Class frmMaintainProduts
 
         ' The upper bound is exclusive. For example, (100000000, 1000000) returns 1,000,000 to
         ' 99,999,999.
-        Return rnd.Next( _
+        ' One generator is shared by all calls, so repeated calls give different numbers.
+        Return randomGenerator.Next( _
                         MinNumber, _
                         MaxNumber)
     End Function
@@ -2185,7 +2188,7 @@ Public Class frmMaintainProduts
         Dim _
             starterRow _
             As _
-            Int32 = 2
+            Int32 = 0
 
         For i As Integer = starterRow To ds. _
             Tables( _
