@@ -210,7 +210,7 @@ Public Class frmMaintainStaff
 
             staffDTO.t_nameProperty = t_name.Text
             staffDTO.t_positionProperty = t_position.Text
-            staffDTO.T_passProperty = CInt(t_pass.Text)
+            staffDTO.T_passProperty = If(Trim(t_pass.Text) = "", 0, CInt(t_pass.Text))
 
             If t_admin.Checked = True Then
                 staffDTO.t_adminProperty = 1
