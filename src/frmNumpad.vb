@@ -32,7 +32,9 @@ Public Class frmNumpad
                 Dim theError As String = ""
                 Try
                     CreatingTables.ShowDialog()
-                    CreateDatabase("RenveLixCarWash")
+                    If CreateDatabase("RenveLixCarWash") <> 0 Then
+                        Throw New Exception("The database could not be created.")
+                    End If
                     createTables()
                     insertDefaultValues()
                     checkIfRegistryExists()
@@ -138,11 +140,21 @@ Public Class frmNumpad
         Dim success As Integer = 0
 
         SQLQuery = ""
+        Dim dataFolder As String = DriveLetter + ":\" + folderLocation + "\Microsoft SQL Server\MSSQL.1\MSSQL\Data"
+        Try
+            Using pathConn As New SqlConnection(myConnection.ConnectionString)
+                pathConn.Open()
+                Using pathCmd As New SqlCommand("SELECT physical_name FROM master.sys.master_files WHERE database_id = 1 AND file_id = 1", pathConn)
+                    dataFolder = Path.GetDirectoryName(CStr(pathCmd.ExecuteScalar()))
+                End Using
+            End Using
+        Catch ex As Exception
+        End Try
         SQLQuery = SQLQuery & vbCrLf & "USE [master] "
         SQLQuery = SQLQuery & vbCrLf & "CREATE DATABASE [RenveLixCarWash] ON PRIMARY "
-        SQLQuery = SQLQuery & vbCrLf & "( NAME = N'RenveLixCarWash', FILENAME = N'" + DriveLetter + ":\" + folderLocation + "\Microsoft SQL Server\MSSQL.1\MSSQL\Data\RenveLixCarWash_data.mdf' , SIZE = 167936KB , MAXSIZE = UNLIMITED, FILEGROWTH = 16384KB ) "
+        SQLQuery = SQLQuery & vbCrLf & "( NAME = N'RenveLixCarWash', FILENAME = N'" + dataFolder + "\RenveLixCarWash_data.mdf' , SIZE = 167936KB , MAXSIZE = UNLIMITED, FILEGROWTH = 16384KB ) "
         SQLQuery = SQLQuery & vbCrLf & " LOG ON  "
-        SQLQuery = SQLQuery & vbCrLf & "( NAME = N'RenveLixCarWash_log', FILENAME = N'" + DriveLetter + ":\" + folderLocation + "\Microsoft SQL Server\MSSQL.1\MSSQL\Data\RenveLixCarWash_log.ldf' , SIZE = 2048KB , MAXSIZE = 2048GB , FILEGROWTH = 16384KB) "
+        SQLQuery = SQLQuery & vbCrLf & "( NAME = N'RenveLixCarWash_log', FILENAME = N'" + dataFolder + "\RenveLixCarWash_log.ldf' , SIZE = 2048KB , MAXSIZE = 2048GB , FILEGROWTH = 16384KB) "
         SQLQuery = SQLQuery & vbCrLf & " COLLATE SQL_Latin1_General_CP1_CI_AS "
         SQLQuery = SQLQuery & vbCrLf & "EXEC dbo.sp_dbcmptlevel @dbname=N'RenveLixCarWash', @new_cmptlevel=80 "
 
@@ -641,7 +653,7 @@ Public Class frmNumpad
 
                 Dim i As Integer = 0
                 For i = 0 To catList.Count - 1
-                    theControlNum = 0
+                    If i <= 23 Then theControlNum = 0
                     If i >= 23 Then
                         selectedCatID = "Other"
                         selectedPos = 24
@@ -789,7 +801,7 @@ Public Class frmNumpad
         Else
             lblWrongPass.Visible = False
             theLabel = theLabel & "0"
-            AmountEntered = CInt(theLabel)
+            If Not Integer.TryParse(theLabel, AmountEntered) Then AmountEntered = -1
             PopulateLabel()
         End If
     End Sub
@@ -799,7 +811,7 @@ Public Class frmNumpad
         Else
             lblWrongPass.Visible = False
             theLabel = theLabel & "1"
-            AmountEntered = CInt(theLabel)
+            If Not Integer.TryParse(theLabel, AmountEntered) Then AmountEntered = -1
             PopulateLabel()
         End If
     End Sub
@@ -809,7 +821,7 @@ Public Class frmNumpad
         Else
             lblWrongPass.Visible = False
             theLabel = theLabel & "2"
-            AmountEntered = CInt(theLabel)
+            If Not Integer.TryParse(theLabel, AmountEntered) Then AmountEntered = -1
 
             PopulateLabel()
         End If
@@ -820,7 +832,7 @@ Public Class frmNumpad
         Else
             lblWrongPass.Visible = False
             theLabel = theLabel & "3"
-            AmountEntered = CInt(theLabel)
+            If Not Integer.TryParse(theLabel, AmountEntered) Then AmountEntered = -1
             PopulateLabel()
         End If
     End Sub
@@ -830,7 +842,7 @@ Public Class frmNumpad
         Else
             lblWrongPass.Visible = False
             theLabel = theLabel & "4"
-            AmountEntered = CInt(theLabel)
+            If Not Integer.TryParse(theLabel, AmountEntered) Then AmountEntered = -1
             PopulateLabel()
         End If
     End Sub
@@ -840,7 +852,7 @@ Public Class frmNumpad
         Else
             lblWrongPass.Visible = False
             theLabel = theLabel & "5"
-            AmountEntered = CInt(theLabel)
+            If Not Integer.TryParse(theLabel, AmountEntered) Then AmountEntered = -1
             PopulateLabel()
         End If
     End Sub
@@ -850,7 +862,7 @@ Public Class frmNumpad
         Else
             lblWrongPass.Visible = False
             theLabel = theLabel & "6"
-            AmountEntered = CInt(theLabel)
+            If Not Integer.TryParse(theLabel, AmountEntered) Then AmountEntered = -1
             PopulateLabel()
         End If
     End Sub
@@ -860,7 +872,7 @@ Public Class frmNumpad
         Else
             lblWrongPass.Visible = False
             theLabel = theLabel & "7"
-            AmountEntered = CInt(theLabel)
+            If Not Integer.TryParse(theLabel, AmountEntered) Then AmountEntered = -1
             PopulateLabel()
         End If
     End Sub
@@ -870,7 +882,7 @@ Public Class frmNumpad
         Else
             lblWrongPass.Visible = False
             theLabel = theLabel & "8"
-            AmountEntered = CInt(theLabel)
+            If Not Integer.TryParse(theLabel, AmountEntered) Then AmountEntered = -1
             PopulateLabel()
         End If
     End Sub
@@ -880,7 +892,7 @@ Public Class frmNumpad
         Else
             lblWrongPass.Visible = False
             theLabel = theLabel & "9"
-            AmountEntered = CInt(theLabel)
+            If Not Integer.TryParse(theLabel, AmountEntered) Then AmountEntered = -1
             PopulateLabel()
         End If
     End Sub
@@ -925,6 +937,7 @@ Public Class frmNumpad
             Try
                 doLogin(CInt(barcodeData.Substring(0, barcodeData.Length - 1)))
             Catch ex As Exception
+                lblWrongPass.Visible = True
 
             End Try
         End If

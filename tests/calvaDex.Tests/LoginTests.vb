@@ -202,6 +202,7 @@ Public Class LoginTests
         Dim mainOpened As Boolean = False
         Dim shownAfterLogin As Boolean = False
         Dim shownAfterDigit As Boolean = True
+        Dim tooLongOpened As Boolean = True
         Dim message As String = ""
         UI.Run(Sub()
                    Dim numpad = ShowNumpad()
@@ -210,12 +211,15 @@ Public Class LoginTests
                    message = numpad.lblWrongPass.Text
                    numpad.btn_1.PerformClick()
                    shownAfterDigit = numpad.lblWrongPass.Visible
+                   ' More digits than a PIN can hold are turned away without an error.
+                   tooLongOpened = LoginAndLeave(numpad, Sub() TypeKeys(numpad, "98765432101" & vbCr), Sub(m) m.Close()) <> ""
                    numpad.Close()
                End Sub)
         Assert.False(mainOpened)
         Assert.True(shownAfterLogin)
         Assert.Equal("Incorrect Password.", message)
         Assert.False(shownAfterDigit)
+        Assert.False(tooLongOpened)
     End Sub
 
     ''' <summary>
