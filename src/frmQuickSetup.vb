@@ -39,7 +39,7 @@ Public Class frmQuickSetup
     ''' </summary>
     Private Sub frmSetupHomepage_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         doDisplayPopup = 0
-        btn_cat_1.PerformClick()
+        btn_cat_1_Click(sender, e)
         doDisplayPopup = 1
     End Sub
 
