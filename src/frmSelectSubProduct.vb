@@ -107,7 +107,7 @@ Public Class frmSelectSubProduct
 
     Private Sub dgAllStaff_CellMouseClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgAllStaff.CellMouseClick
 
-        If dgAllStaff.Rows.IndexOf(dgAllStaff.CurrentRow) > -1 Then 'when row not selected, -1 is returned
+        If e.RowIndex > -1 AndAlso dgAllStaff.Rows.IndexOf(dgAllStaff.CurrentRow) > -1 Then 'when row not selected, -1 is returned
             ' Hidden column 0 supplies the integer passed to updateCart.
             My.Forms.frmMain.updateCart(CInt(dgAllStaff.SelectedRows(0).Cells(0).Value), 0)
             Me.Close()
