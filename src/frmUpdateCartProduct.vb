@@ -106,9 +106,11 @@ Public Class frmUpdateCartProduct
 
         ' The result is left in public fields: saveButtonClicked 1 means update, doDelete 1 means
         ' remove.
+        ' Empty or non-numeric text leaves the dialog open with nothing saved. The price box may
+        ' hold currency text such as $15.00, which converts.
+        If Not IsNumeric(Me.t_sellingPrice.Text) OrElse Not IsNumeric(Me.t_qty.Text) Then Exit Sub
         saveButtonClicked = 1
         Me.product = Common.mainFunctions.removeSpecialCharacters(Me.t_product.Text)
-        ' Both conversions are implicit and throw on empty or non-numeric text.
         Me.sellingPrice = Me.t_sellingPrice.Text
         Me.qty = Me.t_qty.Text
 
@@ -119,14 +121,14 @@ Public Class frmUpdateCartProduct
         Me.t_qty.BackColor = Color.FromArgb(51, 102, 153)
 
         Try
-            ' The text converts implicitly; empty or non-numeric text throws, and the box keeps
-            ' its text.
+            ' The text converts implicitly; empty or non-numeric text throws, and the box is
+            ' reset to 1.
             Dim qty As Integer = Me.t_qty.Text
             qty = qty + 1
             Me.t_qty.Text = qty
 
         Catch ex As Exception
-            qty = 1
+            Me.t_qty.Text = "1"
         End Try
     End Sub
 
@@ -140,7 +142,7 @@ Public Class frmUpdateCartProduct
             Me.t_qty.Text = qty
 
         Catch ex As Exception
-            qty = 0
+            Me.t_qty.Text = "0"
         End Try
     End Sub
 

@@ -168,6 +168,7 @@ Public Class SellingTests
         Dim questionHadCancel As Boolean
         Dim afterAdds, afterEdit, afterDelete As String
         Dim afterClear As Integer = -1
+        Dim emptyQtyKeptOpen As Boolean
         UI.Run(Sub()
                    Dim main = ShowMain()
                    ' Standard Wash has three variants: the dialog lists them, the second is Wagon.
@@ -191,9 +192,13 @@ Public Class SellingTests
                    Press(main.btn_pro_2) ' a second one: asked, and refused
                    afterAdds = String.Join(",", Cart(main).Select(Function(c) c.t_productProperty & " " & c.t_totalProperty))
 
-                   ' Edit the wash line (row 0) to two, through the Edit Item button.
+                   ' Edit the wash line (row 0) to two, through the Edit Item button; an empty
+                   ' quantity is not taken.
                    ClickRow(main.dgCart, 0)
                    UI.WhenShown(Of frmUpdateCartProduct)(Sub(f)
+                                                             f.t_qty.Text = ""
+                                                             f.btnOK.PerformClick()
+                                                             emptyQtyKeptOpen = f.Visible
                                                              f.t_qty.Text = "2"
                                                              f.btnOK.PerformClick()
                                                          End Sub)
@@ -214,6 +219,7 @@ Public Class SellingTests
         Assert.StartsWith("You are about to add: 2 (Last Tin).", question)
         Assert.True(questionHadCancel)
         Assert.Equal("Standard Wash (Wagon) 30,Last Tin 11", afterAdds)
+        Assert.True(emptyQtyKeptOpen)
         Assert.Equal("Last Tin 11,Standard Wash (Wagon) 60 $71.00", afterEdit)
         Assert.Equal("Standard Wash (Wagon) $60.00", afterDelete)
         Assert.Equal(0, afterClear)
