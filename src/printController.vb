@@ -76,6 +76,14 @@ Public Class printController
     End Sub
 
 
+    Private Sub printController_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Dim rpt As ReportDocument = TryCast(Me.CrystalReportViewer1.ReportSource, ReportDocument)
+        If rpt IsNot Nothing Then
+            rpt.Dispose()
+        End If
+    End Sub
+
+
     Private Sub printController_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim PathFileName As String = ""
 
@@ -103,11 +111,11 @@ Public Class printController
                     ' The single quotes make the text a Crystal string literal, and each \r\n
                     ' marker is replaced by chr(10) joined into the formula. This reads
                     ' receiptToPrint(0), so an empty list throws and is shown by the Catch below.
-                    orderReport.DataDefinition.FormulaFields(1).Text = "'" + receiptToPrint(0).TheLineProperty.Replace("\r\n", "' + chr(10) + '") + "'"
+                    orderReport.DataDefinition.FormulaFields(1).Text = "'" + receiptToPrint(0).TheLineProperty.Replace("'", "''").Replace("\r\n", "' + chr(10) + '") + "'"
 
                     Dim ob2 As CrystalDecisions.CrystalReports.Engine.TextObject
                     ob2 = orderReport.ReportDefinition.ReportObjects.Item("txt15")
-                    orderReport.DataDefinition.FormulaFields(0).Text = "'" + receiptToPrint(0).TheLinePriceProperty.Replace("\r\n", "' + chr(10) + '") + "'"
+                    orderReport.DataDefinition.FormulaFields(0).Text = "'" + receiptToPrint(0).TheLinePriceProperty.Replace("'", "''").Replace("\r\n", "' + chr(10) + '") + "'"
 
 
                     ' With the flag set to 1, one copy prints and the form closes straight away
