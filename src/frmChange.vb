@@ -12,7 +12,7 @@ Public Class frmChange
             Me.Close()
         End If
     End Sub
-    Private Sub frmMaintainClients_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmChange_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             ' Stops the pending timed close. Exceptions from the abort are ignored.
             frmChangeThread.Abort()

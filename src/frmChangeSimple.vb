@@ -12,7 +12,7 @@ Public Class frmChangeSimple
             Me.Close()
         End If
     End Sub
-    Private Sub frmMaintainClients_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmChangeSimple_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             ' Stops the pending timed close. Exceptions from the abort are ignored.
             frmChangeThread.Abort()
@@ -20,7 +20,7 @@ Public Class frmChangeSimple
         End Try
     End Sub
 
-    Private Sub frmChange_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmChangeSimple_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         frmChangeThread = New Threading.Thread(AddressOf openFrmChange)
         frmChangeThread.Start()
 

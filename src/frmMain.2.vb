@@ -55,7 +55,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub frmMaintainClients_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F12 Then
             frmNotification.btnCancel.Visible = False
             frmNotification.lblError.Text = "Option not available to Trial Users."
@@ -63,7 +63,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub frmMaintainClients_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Only a non-empty cart asks for confirmation, and a returnClick of 2 keeps the form open.
         If cartDTO.Count > 0 Then
             frmError.noError = 1

@@ -21,12 +21,12 @@ Public Class frmMaintainCustomers
         'Allow the Escape Key to act as the Cancel Button
         If e.KeyChar = Chr(27) Then e.Handled = True : Me.Close()
     End Sub
-    Private Sub frmMaintainClients_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmMaintainCustomers_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview is on, so F5 and F1 work whichever field has focus.
         If e.KeyCode = Windows.Forms.Keys.F5 Then e.Handled = True : savecustomer()
         If e.KeyCode = Windows.Forms.Keys.F1 Then btnSearch_Click(sender, e)
     End Sub
-    Private Sub frmMaintainClients_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmMaintainCustomers_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Clear the id so the next opening starts blank unless the caller sets customerID first.
         customerID = 0
         t_company.Select()
@@ -181,7 +181,7 @@ Public Class frmMaintainCustomers
         ' Discount is the last field. Leaving it moves focus to Save, ready for Enter.
         btnSave.Select()
     End Sub
-    Private Sub frmMaintaincustomer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmMaintainCustomers_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' These are shared and outlive the form, so clear what the last opening left behind.
         addNew = 0
         picture = ""

@@ -131,7 +131,7 @@ Public Class frmMaintainProduts
     ''' F5 saves and F1 opens the search. KeyPreview lets these work from any field.
     ''' </summary>
     Private Sub _
-        frmMaintainClients_KeyDown(sender _
+        frmMaintainProduts_KeyDown(sender _
                                    As _
                                    Object, _
                                    e _
@@ -156,7 +156,7 @@ Public Class frmMaintainProduts
 #Region "Events : On Form Close"
 
     Private Sub _
-        frmMaintainClients_FormClosing(sender _
+        frmMaintainProduts_FormClosing(sender _
                                        As _
                                            Object, _
                                        e _

@@ -20,7 +20,7 @@ Public Class frmMaintainStaff
     ''' F5 saves and F1 opens the search from any control, because KeyPreview sends keys to the form
     ''' first.
     ''' </summary>
-    Private Sub frmMaintainClients_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmMaintainStaff_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F5 Then
             e.Handled = True
             saveStaff()
@@ -29,7 +29,7 @@ Public Class frmMaintainStaff
         End If
     End Sub
 
-    Private Sub frmMaintainClients_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmMaintainStaff_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Cleared so the next opening of this form starts with a new entry.
         staffID = 0
         t_name.Select()

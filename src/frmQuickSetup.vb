@@ -37,7 +37,7 @@ Public Class frmQuickSetup
     ''' Selects category 1 on open so the grid is filled. doDisplayPopup is cleared around the click
     ''' so no rename dialog appears while loading.
     ''' </summary>
-    Private Sub frmSetupHomepage_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+    Private Sub frmQuickSetup_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         doDisplayPopup = 0
         btn_cat_1_Click(sender, e)
         doDisplayPopup = 1

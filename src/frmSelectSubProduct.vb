@@ -18,20 +18,20 @@ Public Class frmSelectSubProduct
 
     End Sub
 
-    Private Sub frmMaintainClients_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmSelectSubProduct_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F1 Then
 
         End If
 
     End Sub
 
-    Private Sub frmMaintainClients_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmSelectSubProduct_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Disposed once the closing click is over: under Mono a grid disposed inside its own click
         ' throws and keeps the mouse, so the sale screen takes no more clicks.
         Me.BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
     End Sub
 
-    Private Sub frmSelectStaff_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSelectSubProduct_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Try
             Dim t_length = 0
             Dim stock As New DAO.Product.ProductDAOImpl

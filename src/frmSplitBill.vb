@@ -25,7 +25,7 @@ Public Class frmSplitBill
     ''' row and the numpad enter digits, but only the numpad decimal key adds a dot. Focus returns
     ''' to btnCash after each key.
     ''' </summary>
-    Private Sub frmMaintainClients_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmSplitBill_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.NumPad0 Or e.KeyCode = Keys.D0 Then
             btn_0_Click(sender, e)
             btnCash.Select()
@@ -62,7 +62,7 @@ Public Class frmSplitBill
         End If
     End Sub
 
-    Private Sub frmMaintainClients_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmSplitBill_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Me.Dispose()
     End Sub
 
