@@ -26,22 +26,22 @@ Partial Class frmSelectSubProduct
         Dim DataGridViewCellStyle5 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle6 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmSelectSubProduct))
-        Me.dgAllStaff = New System.Windows.Forms.DataGridView()
+        Me.dgProducts = New System.Windows.Forms.DataGridView()
         Me.lbl1 = New System.Windows.Forms.Label()
         Me.btnCancel = New System.Windows.Forms.Button()
-        CType(Me.dgAllStaff, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dgProducts, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'dgAllStaff
+        'dgProducts
         '
-        Me.dgAllStaff.AllowDrop = True
-        Me.dgAllStaff.AllowUserToAddRows = False
-        Me.dgAllStaff.AllowUserToDeleteRows = False
-        Me.dgAllStaff.AllowUserToOrderColumns = True
-        Me.dgAllStaff.AllowUserToResizeColumns = False
-        Me.dgAllStaff.AllowUserToResizeRows = False
-        Me.dgAllStaff.BackgroundColor = System.Drawing.Color.Black
-        Me.dgAllStaff.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.dgProducts.AllowDrop = True
+        Me.dgProducts.AllowUserToAddRows = False
+        Me.dgProducts.AllowUserToDeleteRows = False
+        Me.dgProducts.AllowUserToOrderColumns = True
+        Me.dgProducts.AllowUserToResizeColumns = False
+        Me.dgProducts.AllowUserToResizeRows = False
+        Me.dgProducts.BackgroundColor = System.Drawing.Color.Black
+        Me.dgProducts.BorderStyle = System.Windows.Forms.BorderStyle.None
         DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle4.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle4.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -49,9 +49,9 @@ Partial Class frmSelectSubProduct
         DataGridViewCellStyle4.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle4.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle4.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.dgAllStaff.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle4
-        Me.dgAllStaff.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgAllStaff.ColumnHeadersVisible = False
+        Me.dgProducts.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle4
+        Me.dgProducts.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgProducts.ColumnHeadersVisible = False
         DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle5.BackColor = System.Drawing.Color.FromArgb(CType(CType(135, Byte), Integer), CType(CType(135, Byte), Integer), CType(CType(135, Byte), Integer))
         DataGridViewCellStyle5.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -59,10 +59,10 @@ Partial Class frmSelectSubProduct
         DataGridViewCellStyle5.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle5.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle5.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.dgAllStaff.DefaultCellStyle = DataGridViewCellStyle5
-        Me.dgAllStaff.Location = New System.Drawing.Point(48, 52)
-        Me.dgAllStaff.Name = "dgAllStaff"
-        Me.dgAllStaff.ReadOnly = True
+        Me.dgProducts.DefaultCellStyle = DataGridViewCellStyle5
+        Me.dgProducts.Location = New System.Drawing.Point(48, 52)
+        Me.dgProducts.Name = "dgProducts"
+        Me.dgProducts.ReadOnly = True
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle6.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle6.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -70,12 +70,12 @@ Partial Class frmSelectSubProduct
         DataGridViewCellStyle6.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle6.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle6.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.dgAllStaff.RowHeadersDefaultCellStyle = DataGridViewCellStyle6
-        Me.dgAllStaff.RowHeadersVisible = False
-        Me.dgAllStaff.RowTemplate.Height = 40
-        Me.dgAllStaff.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.dgAllStaff.Size = New System.Drawing.Size(371, 203)
-        Me.dgAllStaff.TabIndex = 711
+        Me.dgProducts.RowHeadersDefaultCellStyle = DataGridViewCellStyle6
+        Me.dgProducts.RowHeadersVisible = False
+        Me.dgProducts.RowTemplate.Height = 40
+        Me.dgProducts.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dgProducts.Size = New System.Drawing.Size(371, 203)
+        Me.dgProducts.TabIndex = 711
         '
         'lbl1
         '
@@ -115,19 +115,19 @@ Partial Class frmSelectSubProduct
         Me.ClientSize = New System.Drawing.Size(465, 312)
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.lbl1)
-        Me.Controls.Add(Me.dgAllStaff)
+        Me.Controls.Add(Me.dgProducts)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.KeyPreview = True
         Me.Name = "frmSelectSubProduct"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Select Product | Simply POS for Car Wash"
-        CType(Me.dgAllStaff, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dgProducts, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents dgAllStaff As System.Windows.Forms.DataGridView
+    Friend WithEvents dgProducts As System.Windows.Forms.DataGridView
     Friend WithEvents lbl1 As System.Windows.Forms.Label
     Friend WithEvents btnCancel As System.Windows.Forms.Button
 End Class

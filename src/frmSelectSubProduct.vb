@@ -53,7 +53,7 @@ Public Class frmSelectSubProduct
                     new_prdDTO.t_line2Property = CStr(llist(i).t_stockProperty)
                     ListToUse.Add(new_prdDTO)
                 Next
-                dgAllStaff.DataSource = ListToUse
+                dgProducts.DataSource = ListToUse
             End If
 
             'hide non-essential columns
@@ -62,34 +62,34 @@ Public Class frmSelectSubProduct
             If ListToUse.Count > 0 Then
                 ' More than ten rows narrows the one visible column from 368 to 351 pixels,
                 ' leaving 17 of the grid's 371 pixels free.
-                If t_length = 1 Then dgAllStaff.Columns(6).Width() = CInt("351") _
-                       Else dgAllStaff.Columns(6).Width() = CInt("368")
+                If t_length = 1 Then dgProducts.Columns(6).Width() = CInt("351") _
+                       Else dgProducts.Columns(6).Width() = CInt("368")
 
                 ' Only column 6 stays visible. The indexes follow the columns the grid generates
                 ' from productDTO's properties, so reordering those properties changes what shows.
-                dgAllStaff.Columns(0).Visible = False
-                dgAllStaff.Columns(1).Visible = False
-                dgAllStaff.Columns(2).Visible = False
-                dgAllStaff.Columns(3).Visible = False
-                dgAllStaff.Columns(5).Visible = False
-                dgAllStaff.Columns(7).Visible = False
-                dgAllStaff.Columns(4).Visible = False
-                dgAllStaff.Columns(8).Visible = False
-                dgAllStaff.Columns(9).Visible = False
-                dgAllStaff.Columns(10).Visible = False
-                dgAllStaff.Columns(11).Visible = False
-                dgAllStaff.Columns(12).Visible = False
-                dgAllStaff.Columns(13).Visible = False
-                dgAllStaff.Columns(14).Visible = False
-                dgAllStaff.Columns(15).Visible = False
-                dgAllStaff.Columns(16).Visible = False
-                dgAllStaff.Columns(17).Visible = False
-                dgAllStaff.Columns(18).Visible = False
-                dgAllStaff.Columns(19).Visible = False
-                dgAllStaff.Columns(20).Visible = False
-                dgAllStaff.Columns(21).Visible = False
-                dgAllStaff.Columns(22).Visible = False
-                dgAllStaff.Columns(23).Visible = False
+                dgProducts.Columns(0).Visible = False
+                dgProducts.Columns(1).Visible = False
+                dgProducts.Columns(2).Visible = False
+                dgProducts.Columns(3).Visible = False
+                dgProducts.Columns(5).Visible = False
+                dgProducts.Columns(7).Visible = False
+                dgProducts.Columns(4).Visible = False
+                dgProducts.Columns(8).Visible = False
+                dgProducts.Columns(9).Visible = False
+                dgProducts.Columns(10).Visible = False
+                dgProducts.Columns(11).Visible = False
+                dgProducts.Columns(12).Visible = False
+                dgProducts.Columns(13).Visible = False
+                dgProducts.Columns(14).Visible = False
+                dgProducts.Columns(15).Visible = False
+                dgProducts.Columns(16).Visible = False
+                dgProducts.Columns(17).Visible = False
+                dgProducts.Columns(18).Visible = False
+                dgProducts.Columns(19).Visible = False
+                dgProducts.Columns(20).Visible = False
+                dgProducts.Columns(21).Visible = False
+                dgProducts.Columns(22).Visible = False
+                dgProducts.Columns(23).Visible = False
             Else 'there is an issue with the product table
                 ' With no match, the error dialog is shown and End then stops the whole
                 ' application, not just this form.
@@ -105,11 +105,11 @@ Public Class frmSelectSubProduct
         End Try
     End Sub
 
-    Private Sub dgAllStaff_CellMouseClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgAllStaff.CellMouseClick
+    Private Sub dgAllStaff_CellMouseClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgProducts.CellMouseClick
 
-        If e.RowIndex > -1 AndAlso dgAllStaff.Rows.IndexOf(dgAllStaff.CurrentRow) > -1 Then 'when row not selected, -1 is returned
+        If e.RowIndex > -1 AndAlso dgProducts.Rows.IndexOf(dgProducts.CurrentRow) > -1 Then 'when row not selected, -1 is returned
             ' Hidden column 0 supplies the integer passed to updateCart.
-            My.Forms.frmMain.updateCart(CInt(dgAllStaff.SelectedRows(0).Cells(0).Value), 0)
+            My.Forms.frmMain.updateCart(CInt(dgProducts.SelectedRows(0).Cells(0).Value), 0)
             Me.Close()
         End If
 

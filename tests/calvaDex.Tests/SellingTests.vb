@@ -173,8 +173,8 @@ Public Class SellingTests
                    Dim main = ShowMain()
                    ' Standard Wash has three variants: the dialog lists them, the second is Wagon.
                    UI.WhenShown(Of frmSelectSubProduct)(Sub(f)
-                                                            variants = f.dgAllStaff.Rows.Count
-                                                            ClickRow(f.dgAllStaff, 1)
+                                                            variants = f.dgProducts.Rows.Count
+                                                            ClickRow(f.dgProducts, 1)
                                                         End Sub)
                    Press(main.btn_cat_1)
                    Press(CType(main.Controls.Find("btn_pro_" & ProductSlot(1, "Standard Wash"), True)(0), Button))
