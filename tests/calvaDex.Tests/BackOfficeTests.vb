@@ -8,8 +8,8 @@ Imports calvaDex.DTO.Product
 Imports calvaDex.DTO.Staff
 
 ''' <summary>
-''' Back office: J13 products, J14 customers, J15 staff, J16 options and invoice layout, J17 homepage
-''' setup and J19 the Tools menu; each through the forms' own handlers, checked in the database.
+''' Back office: products, customers, staff, options and invoice layout, homepage
+''' setup and the Tools menu; each through the forms' own handlers, checked in the database.
 ''' </summary>
 <Collection("db")>
 Public Class BackOfficeTests
@@ -84,7 +84,7 @@ Public Class BackOfficeTests
 
 #End Region
 
-#Region "J13 Products"
+#Region "Products"
 
     <Fact>
     Public Sub Product_AddThenEdit_SecondSaveUpdatesTheSameRow()
@@ -267,7 +267,7 @@ Public Class BackOfficeTests
 
 #End Region
 
-#Region "J14 Customers"
+#Region "Customers"
 
     <Fact>
     Public Sub Customer_AddThenEdit_SecondSaveUpdatesTheSameRow()
@@ -367,7 +367,7 @@ Public Class BackOfficeTests
 
 #End Region
 
-#Region "J15 Staff"
+#Region "Staff"
 
     <Fact>
     Public Sub Staff_AddWithPinAsDefault_ThenEdit()
@@ -435,7 +435,7 @@ Public Class BackOfficeTests
 
 #End Region
 
-#Region "J16 Options and invoice layout"
+#Region "Options and invoice layout"
 
     <Fact>
     Public Sub Options_RemindersCashDrawerAndSync_SavedAndShownAgain()
@@ -489,7 +489,7 @@ Public Class BackOfficeTests
 
 #End Region
 
-#Region "J17 Homepage setup"
+#Region "Homepage setup"
 
     <Fact>
     Public Sub Homepage_CategoryAndButtonSetUp_ShowOnTheSaleScreen()
@@ -589,7 +589,7 @@ Public Class BackOfficeTests
 
 #End Region
 
-#Region "J19 Tools menu, and the menu items wired here"
+#Region "Tools menu, and the menu items wired here"
 
     <Fact>
     Public Sub ToolsMenuAndF12_ShowTheTrialNotice()

@@ -4,7 +4,7 @@ Imports calvaDex.DAO.Staff
 Imports calvaDex.DTO.Staff
 
 ''' <summary>
-''' J1 first run, J2 login by PIN and card, rights and logout, J3 trial and activation, J4 the
+''' First run, login by PIN and card, rights and logout, trial and activation, the
 ''' createDatabase class; plus the rules of addNewDBFields (dbFieldsDAOImpl).
 ''' </summary>
 <Collection("db")>

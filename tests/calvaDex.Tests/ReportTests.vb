@@ -8,8 +8,8 @@ Imports calvaDex.DTO.Staff
 Imports CrystalDecisions.CrystalReports.Engine
 
 ''' <summary>
-''' J20 sales report (by product, staff, payment type), J21 stock report (all items, low stock),
-''' J22 till report and the Excel export, over two sales made on the sale screen by a staff member
+''' Sales report (by product, staff, payment type), stock report (all items, low stock),
+''' till report and the Excel export, over two sales made on the sale screen by a staff member
 ''' of their own; and the receipt (printSmallReceipt + doPrint.printReceipt) of the first sale.
 ''' Sale 1 (cash): 2 x Report Wash (22.00 inc 10% GST, cost 5.00) and 1 x Report Polish (33.00,
 ''' cost 12.00) = 77.00, GST 7.00. Sale 2 (Eftpos): 1 x Report Wash = 22.00, GST 2.00.

@@ -3,8 +3,8 @@ Imports calvaDex.DAO.Order
 Imports calvaDex.DTO.Order
 
 ''' <summary>
-''' J10 scanner input (product barcode, loyalty card, CARWASH ticket paid in full or split), J11 the
-''' sale's customer, delivery address and statement, J18 Reprint Order; all through frmMain, frmSearch,
+''' Scanner input (product barcode, loyalty card, CARWASH ticket paid in full or split), the
+''' sale's customer, delivery address and statement, Reprint Order; all through frmMain, frmSearch,
 ''' frmPayOrder, frmSplitBill, frmDelivery and frmStatement.
 ''' </summary>
 <Collection("db")>
@@ -74,7 +74,7 @@ Public Class SearchTests
 
 #End Region
 
-#Region "J10 scanner input"
+#Region "Scanner input"
 
     <Fact>
     Public Sub ScanProductBarcode_AddsItToTheCartOnce()
@@ -198,7 +198,7 @@ Public Class SearchTests
 
 #End Region
 
-#Region "J11 customer on the sale"
+#Region "Customer on the sale"
 
     <Fact>
     Public Sub MyCustomer_ChoosesTheSaleCustomerFromTheSearch()
@@ -290,7 +290,7 @@ Public Class SearchTests
 
 #End Region
 
-#Region "J18 Reprint Order"
+#Region "Reprint Order"
 
     <Fact>
     Public Sub ReprintOrder_ShowsTheChosenOrdersReceipt()

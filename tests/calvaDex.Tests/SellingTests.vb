@@ -4,8 +4,8 @@ Imports calvaDex.DAO.Quick
 Imports calvaDex.DTO.Product
 
 ''' <summary>
-''' J5 category and product pages, J6 cart (variants, stock reminders, edit, delete, clear), J7
-''' discount, J8 tickets, J9 payment (cash, Eftpos, part payment, Pay Later) and J12 the reprint
+''' Category and product pages, cart (variants, stock reminders, edit, delete, clear),
+''' discount, tickets, payment (cash, Eftpos, part payment, Pay Later) and the reprint
 ''' from the recent orders grid; all through frmMain's own handlers, checked in the database.
 ''' </summary>
 <Collection("db")>
