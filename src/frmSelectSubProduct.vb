@@ -62,8 +62,8 @@ Public Class frmSelectSubProduct
             If ListToUse.Count > 0 Then
                 ' More than ten rows narrows the one visible column from 368 to 351 pixels,
                 ' leaving 17 of the grid's 371 pixels free.
-                If t_length = 1 Then dgProducts.Columns(6).Width() = CInt("351") _
-                       Else dgProducts.Columns(6).Width() = CInt("368")
+                If t_length = 1 Then dgProducts.Columns(6).Width() = 351 _
+                       Else dgProducts.Columns(6).Width() = 368
 
                 ' Only column 6 stays visible. The indexes follow the columns the grid generates
                 ' from productDTO's properties, so reordering those properties changes what shows.

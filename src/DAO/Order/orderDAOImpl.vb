@@ -822,9 +822,9 @@ Namespace DAO.Order
                     ' gives "345", and a six-digit ID such as 123456 gives "456", the last three
                     ' digits in both cases.
                     If dataReader.Item("t_orderID") <= 99999 Then
-                        currentOpenOrder.OrderIDProperty = CStr(dataReader.Item("t_orderID")).ToString().Substring(2, 3)
+                        currentOpenOrder.OrderIDProperty = CStr(dataReader.Item("t_orderID")).Substring(2, 3)
                     Else
-                        currentOpenOrder.OrderIDProperty = CStr(dataReader.Item("t_orderID")).ToString().Substring(3, 3)
+                        currentOpenOrder.OrderIDProperty = CStr(dataReader.Item("t_orderID")).Substring(3, 3)
                     End If
                     currentOpenOrder.MinuteDifferenceProperty = dataReader.Item("timeDifference")
                     listOfOpenOrders.Add(currentOpenOrder)
