@@ -523,14 +523,19 @@ Partial Public Class frmMain
 
 
         Catch ex As Exception
-            ' Every exception raised in this routine ends here, including database errors, not
-            ' only printing failures. It opens the browser at the download link and logs the
-            ' message with the prefix "X2".
-            MsgBox("It seems that Crystal Report isn't installed." & Chr(13) & Chr(10) &
-                   "Click OK to download/intall Crystal Report and fix this problem." & Chr(13) & Chr(10) & Chr(13) & Chr(10) &
-                   " (A new browser will open location 'http://www.posvendor.example/downloads/' and download file: 'Crystal Report 2008')")
+            ' Every exception raised in this routine ends here and is logged with the prefix "X2".
+            ' Only a report runtime that fails to load (FileNotFoundException) opens the browser at
+            ' the download link; any other error is shown as it is, and the cart is kept as above.
+            If TypeOf ex Is System.IO.FileNotFoundException Then
+                MsgBox("It seems that Crystal Report isn't installed." & Chr(13) & Chr(10) &
+                       "Click OK to download/intall Crystal Report and fix this problem." & Chr(13) & Chr(10) & Chr(13) & Chr(10) &
+                       " (A new browser will open location 'http://www.posvendor.example/downloads/' and download file: 'Crystal Report 2008')")
 
-            System.Diagnostics.Process.Start("http://www.posvendor.example/download/CRRedist2008_x86.msi")
+                System.Diagnostics.Process.Start("http://www.posvendor.example/download/CRRedist2008_x86.msi")
+            Else
+                MsgBox("CRITICAL ERROR. " & ex.Message)
+                orderDiscountExtra = orderDiscountExtra + loyaltyDiscount
+            End If
 
             Dim dao As New DAO.renroViaForCarWash.renroViaDAOImpl()
             dao.insertError("X2 " & ex.Message)

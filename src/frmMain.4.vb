@@ -495,6 +495,14 @@ Partial Public Class frmMain
         If barcodeFlag = 1 Then
             enterKeyPressed()
         Else
+            ' Like Cash and EFTPOS, a Pay Later sale needs a ticket; an account customer shows the
+            ' button even when no ticket is chosen.
+            If CarWashIDNumber = 0 Then
+                frmError.btnCancel.Visible = False
+                frmError.lblError.Text = "Please Select a Ticket ID!"
+                frmError.ShowDialog()
+                Exit Sub
+            End If
             paymentButtonClicked = "Account"
             If totalCash = 0.0 And totalEftpos = 0.0 And AmountEntered = 0.0 Then
                 AmountEntered = orderTotal

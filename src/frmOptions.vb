@@ -145,8 +145,6 @@ Public Class frmOptions
             optionDTO.outOfStockReminderProperty = 0
         End If
 
-        ''hardcode the password as simply since tapos na ang project
-        optionDTO.t_passProperty = "simply"
         optionDTO.T_cashDrawerProperty = t_cashDrawer.Text.Trim
 
         ' The database is written before the registry. If the registry step fails, the options are

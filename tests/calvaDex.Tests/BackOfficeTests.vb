@@ -442,8 +442,11 @@ Public Class BackOfficeTests
         Dim oldDrawer = PosKey().GetValue("cashDrawer")
         Dim oldSync = PosKey().GetValue("iSync")
         Dim reopened As String = ""
+        Dim passKept As Integer
         Try
             UI.Run(Sub()
+                       Dim passwords As New DAO.renroViaForCarWash.renroViaDAOImpl
+                       passwords.updatePassword("Front Desk 7")
                        Dim f As New frmOptions
                        f.Show()
                        f.chk2_2.Checked = True
@@ -451,6 +454,7 @@ Public Class BackOfficeTests
                        f.t_cashDrawer.Text = "Front Drawer"
                        f.cboSync.SelectedIndex = 1
                        f.btnOK.PerformClick()
+                       passKept = passwords.checkPassword("Front Desk 7")
                        Dim again As New frmOptions
                        again.Show()
                        reopened = again.chk2_1.Checked & "|" & again.chk3_1.Checked & "|" & again.t_cashDrawer.Text & "|" & again.cboSync.Text
@@ -462,6 +466,8 @@ Public Class BackOfficeTests
             Assert.Equal("Front Drawer", PosKey().GetValue("cashDrawer"))
             Assert.Equal("1", PosKey().GetValue("iSync"))
             Assert.Equal("False|True|Front Drawer|No", reopened)
+            ' Saving the options keeps the stored password.
+            Assert.Equal(1, passKept)
         Finally
             If oldDrawer IsNot Nothing Then PosKey().SetValue("cashDrawer", oldDrawer)
             If oldSync IsNot Nothing Then PosKey().SetValue("iSync", oldSync)

@@ -128,6 +128,37 @@ Public Class SellingTests
     End Sub
 
     <Fact>
+    Public Sub CashSaleWhoseReceiptCannotPrint_ShowsWhy()
+        StockProduct("Wax Tin", 10, 2, 8)
+        Dim report = ".rpt/printOrderSmall.rpt"
+        Dim shown As String = ""
+        IO.File.Move(report, report & ".away")
+        Try
+            UI.Run(Sub()
+                       Dim main = ShowMain()
+                       Press(main.btn_cat_5)
+                       Press(main.btn_pro_8)
+                       Dim timer As New Windows.Forms.Timer With {.Interval = 50}
+                       AddHandler timer.Tick, Sub()
+                                                  For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                                      If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                                                          shown = CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
+                                                          f.Close()
+                                                      End If
+                                                  Next
+                                              End Sub
+                       timer.Start()
+                       Press(main.btnCash)
+                       timer.Stop()
+                       main.Dispose()
+                   End Sub)
+        Finally
+            IO.File.Move(report & ".away", report)
+        End Try
+        Assert.Equal("CRITICAL ERROR. Unable to locate report file:" & vbCrLf & report, shown)
+    End Sub
+
+    <Fact>
     Public Sub ProductPages_NextAndFirstPage_AndCategoryPages()
         StockProduct("Wax Tin", 10, 2, 8)
         StockProduct("Page Two Polish", 10, 2, 36)
@@ -302,6 +333,32 @@ Public Class SellingTests
         Assert.Equal("", receipt)
         Assert.Equal("47 True", mapButton)
         Assert.Equal(1, mapOrders)
+    End Sub
+
+    <Fact>
+    Public Sub PayLaterWithNoTicket_AsksForOne()
+        StockProduct("Wax Tin", 10, 2, 8)
+        Scalar("insert into customers (t_company, t_name, t_surname, t_account, t_loyaltyID, t_loyaltyDiscount, t_show) values ('Fleet Co', 'Jo', 'Driver', 1, 424201, 0, 1)")
+        Dim message As String = ""
+        Dim before, after As Integer
+        UI.Run(Sub()
+                   Dim main = ShowMain()
+                   UI.WhenShown(Of floorPlan)(Sub(f) f.btnCancel.PerformClick())
+                   Press(main.btnSelectTable)
+                   main.selectCustomer("424201")
+                   Press(main.btn_cat_5)
+                   Press(main.btn_pro_8)
+                   before = LastOrderID()
+                   UI.WhenShown(Of frmError)(Sub(f)
+                                                 message = f.lblError.Text
+                                                 f.btnOK.PerformClick()
+                                             End Sub)
+                   Press(main.btnAccount)
+                   after = LastOrderID()
+                   main.Dispose()
+               End Sub)
+        Assert.Equal("Please Select a Ticket ID!", message)
+        Assert.Equal(before, after)
     End Sub
 
     <Fact>

@@ -197,9 +197,9 @@ Namespace DAO.Staff
                 End While
 
             Catch ex As Exception
+                errorDAO.insertError("E5 " + ex.Message)
                 MsgBox("An error occured while trying to connect to the database. Probably because the server IP address is not reachable. Contact support for more.")
                 End
-                errorDAO.insertError("E5 " + ex.Message)
             Finally
                 cmd.Connection.Close()
             End Try
